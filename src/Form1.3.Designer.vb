@@ -1,0 +1,59 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button45 As System.Windows.Forms.Button
+    Friend WithEvents sdxf_2 As System.Windows.Forms.Button
+    Friend WithEvents sdxf_1 As System.Windows.Forms.Button
+    Friend WithEvents sdxf_3 As System.Windows.Forms.Button
+    Friend WithEvents sdxf_4 As System.Windows.Forms.Button
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents tg_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents xy_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents rd_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents nd_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents d_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents np_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents p_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Panel25 As System.Windows.Forms.Panel
+    Friend WithEvents co_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents um_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents m_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents sug As System.Windows.Forms.Button
+    Friend WithEvents azs As System.Windows.Forms.Button
+    Friend WithEvents xz As System.Windows.Forms.Button
+    Friend WithEvents en_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents e_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents cms_1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents csr_cm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents file_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HgjhgJhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JhgjhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents row_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ec_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents err_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tools2_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tools_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents filter_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents acad_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents help_dmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents saf_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImportAndConvertSurveyFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportAndConvertSurveyFromClipboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenDemoFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PasteKeyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents QuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mi_sep As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mi_slot1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mi_slot2 As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mi_slot3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mi_slot4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mi_slot5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mi_slot6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mi_slot7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents er_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents inr_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inra_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inrb_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ccr_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pa_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pb_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rcr_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents iaf_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dcr_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboveSelectedRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BelowSelectedRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tp_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents td_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dcr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bs_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForPlottingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForNoPlottingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AsDisabledToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsNormalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_dh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_eh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents c_ea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SetDefaultColumnsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents gfe_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents gne_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MarkingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModifyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ViewSystemMessagesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateErrorReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CreateLayerDescriptionTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoCADSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdjustPlotSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdjustProgramSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditJobDetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents fillm_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FilterManagerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_plot_auto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutArborCADToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisitWebsiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents fil_menu2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fil_menu10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dm_cb As System.Windows.Forms.RadioButton
+    Friend WithEvents tsc7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents dsr_cm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents r_fmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsc6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pacr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pbcr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents csr2_cm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsc3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsc4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents msr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dis_sr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inra_cm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inrb_cm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsc2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents usr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ena_sr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents csr_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ecr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsc1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sel_all_menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dxf_lb As System.Windows.Forms.ListBox
+End Class

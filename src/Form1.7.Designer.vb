@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button37 As System.Windows.Forms.Button
+    Friend WithEvents Button39 As System.Windows.Forms.Button
+    Friend WithEvents Panel27 As System.Windows.Forms.Panel
+    Friend WithEvents rtrb As System.Windows.Forms.ComboBox
+    Friend WithEvents rt_rb As System.Windows.Forms.RadioButton
+    Friend WithEvents Button40 As System.Windows.Forms.Button
+    Friend WithEvents Panel28 As System.Windows.Forms.Panel
+    Friend WithEvents Button47 As System.Windows.Forms.Button
+    Friend WithEvents Button46 As System.Windows.Forms.Button
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Panel29 As System.Windows.Forms.Panel
+    Friend WithEvents mall As System.Windows.Forms.RadioButton
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Button50 As System.Windows.Forms.Button
+    Friend WithEvents mnot As System.Windows.Forms.RadioButton
+    Friend WithEvents es_tt_pan As System.Windows.Forms.Panel
+    Friend WithEvents es_pc_pan As System.Windows.Forms.Panel
+    Friend WithEvents es_dia_pan As System.Windows.Forms.Panel
+    Friend WithEvents es_hgt_pan As System.Windows.Forms.Panel
+    Friend WithEvents es_rpr_pan As System.Windows.Forms.Panel
+    Friend WithEvents Button51 As System.Windows.Forms.Button
+    Friend WithEvents Panel36 As System.Windows.Forms.Panel
+    Friend WithEvents es_butts_pan As System.Windows.Forms.Panel
+    Friend WithEvents Button52 As System.Windows.Forms.Button
+    Friend WithEvents Button53 As System.Windows.Forms.Button
+    Friend WithEvents su_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel39 As System.Windows.Forms.Panel
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents s_dxf2b As System.Windows.Forms.Button
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button55 As System.Windows.Forms.Button
+    Friend WithEvents cat_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents hgt_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents uhgt_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents lhgt_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents csn_co As System.Windows.Forms.ComboBox
+    Friend WithEvents csw_co As System.Windows.Forms.ComboBox
+    Friend WithEvents cse_co As System.Windows.Forms.ComboBox
+    Friend WithEvents css_co As System.Windows.Forms.ComboBox
+    Friend WithEvents uw_co As System.Windows.Forms.ComboBox
+    Friend WithEvents ue_co As System.Windows.Forms.ComboBox
+    Friend WithEvents us_co As System.Windows.Forms.ComboBox
+    Friend WithEvents un_co As System.Windows.Forms.ComboBox
+    Friend WithEvents uhd_co As System.Windows.Forms.ComboBox
+    Friend WithEvents ucd_co As System.Windows.Forms.ComboBox
+    Friend WithEvents mess_lb As System.Windows.Forms.ListBox
+    Friend WithEvents Panel40 As System.Windows.Forms.Panel
+    Friend WithEvents ana_uc As System.Windows.Forms.CheckBox
+    Friend WithEvents Button56 As System.Windows.Forms.Button
+    Friend WithEvents ana_xyp As System.Windows.Forms.CheckBox
+    Friend WithEvents ana_diah As System.Windows.Forms.CheckBox
+End Class

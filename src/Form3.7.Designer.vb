@@ -1,0 +1,50 @@
+Partial Class Form3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dpt_12 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_11 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_10 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_9 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_8 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_7 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_6 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_5 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_4 As System.Windows.Forms.TextBox
+    Friend WithEvents dpt_40 As System.Windows.Forms.Label
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents rr_cbox As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents rr_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rr_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rr_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents c1rr_d As System.Windows.Forms.RadioButton
+    Friend WithEvents c1rr_s As System.Windows.Forms.RadioButton
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents c2rr_d As System.Windows.Forms.RadioButton
+    Friend WithEvents c2rr_s As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents c3rr_d As System.Windows.Forms.RadioButton
+    Friend WithEvents c3rr_s As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents c4rr_d As System.Windows.Forms.RadioButton
+    Friend WithEvents c4rr_s As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents c5rr_d As System.Windows.Forms.RadioButton
+    Friend WithEvents c5rr_s As System.Windows.Forms.RadioButton
+    Friend WithEvents rr_pan As System.Windows.Forms.Panel
+    Friend WithEvents ret_len As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents rem_len As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents cat_dia_ring_len As System.Windows.Forms.TextBox
+    Friend WithEvents Button32 As System.Windows.Forms.Button
+End Class

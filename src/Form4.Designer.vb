@@ -1,0 +1,53 @@
+Partial Class Form4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents csm As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem18 As System.Windows.Forms.MenuItem
+    Friend WithEvents menu_sc As System.Windows.Forms.MenuItem
+    Friend WithEvents menu_mod As System.Windows.Forms.MenuItem
+    Friend WithEvents fbut_box As System.Windows.Forms.Panel
+    Friend WithEvents sw_fb As System.Windows.Forms.Button
+    Friend WithEvents se_fb As System.Windows.Forms.Button
+    Friend WithEvents nw_fb As System.Windows.Forms.Button
+    Friend WithEvents ne_fb As System.Windows.Forms.Button
+    Friend WithEvents tpo_fb As System.Windows.Forms.Button
+    Friend WithEvents y_fb As System.Windows.Forms.Button
+    Friend WithEvents x_fb As System.Windows.Forms.Button
+    Friend WithEvents add_menu As System.Windows.Forms.MenuItem
+    Friend WithEvents dup_menu As System.Windows.Forms.MenuItem
+    Friend WithEvents del_menu As System.Windows.Forms.MenuItem
+    Friend WithEvents ig_txt As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents igs_txt As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents ige_txt As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents uadc As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents menu_file As System.Windows.Forms.MenuItem
+    Friend WithEvents fm_ifs As System.Windows.Forms.MenuItem
+    Friend WithEvents fm_pfs As System.Windows.Forms.MenuItem
+    Friend WithEvents fm_aq As System.Windows.Forms.MenuItem
+    Friend WithEvents elab As System.Windows.Forms.Label
+    Friend WithEvents recom_fb As System.Windows.Forms.Button
+    Friend WithEvents comm_fb As System.Windows.Forms.Button
+    Friend WithEvents latin_fb As System.Windows.Forms.Button
+    Friend WithEvents z_fb As System.Windows.Forms.Button
+    Friend WithEvents sett_menu As System.Windows.Forms.MenuItem
+    Friend WithEvents rule_menu As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_n As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_s As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_e As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_w As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_ne As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_nw As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_se As System.Windows.Forms.MenuItem
+    Friend WithEvents menk_sw As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents tms_m As System.Windows.Forms.MenuItem
+    Friend WithEvents tms_ms As System.Windows.Forms.MenuItem
+    Friend WithEvents use_asd As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem19 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+End Class
