@@ -1388,7 +1388,7 @@ confirm_trees_mark:
                                                         ' "Oak tree" with "TREE" replaced by "ash" is found
                                                         ' at 5 and gives "Oak " & "ash" & the 0 trailing
                                                         ' characters, i.e. "Oak ash".
-                                                        mele_txt = Left(mele_txt, mod_data - 1) & rbox.Text & Right(mele_txt, Len(mele_txt) - (mod_data + Len(fbox.Text) - 1))
+                                                        mele_txt = Strings.Left(mele_txt, mod_data - 1) & rbox.Text & Strings.Right(mele_txt, Len(mele_txt) - (mod_data + Len(fbox.Text) - 1))
                                                     End If
                                                     If mod_columns = 56 Then
                                                         mele_txt = rbox.Text
@@ -1410,7 +1410,7 @@ confirm_trees_mark:
                                                 If Mid(mele_txt, mod_data, Len(fbox.Text)).ToUpper = fbox.Text.ToUpper Then
                                                     'replace the text
                                                     If mod_columns = 52 Then
-                                                        mele_txt = Left(mele_txt, mod_data - 1) & rbox.Text & Right(mele_txt, Len(mele_txt) - (mod_data + Len(fbox.Text) - 1))
+                                                        mele_txt = Strings.Left(mele_txt, mod_data - 1) & rbox.Text & Strings.Right(mele_txt, Len(mele_txt) - (mod_data + Len(fbox.Text) - 1))
                                                     End If
                                                     If mod_columns = 57 Then
                                                         mele_txt = rbox.Text

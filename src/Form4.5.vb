@@ -11,9 +11,6 @@ Partial Friend Class Form4
 	' ****************************************************************************************************************
 	' ****************************************************************************************************************
 	
-    Dim n_dt$, s_dt$, e_dt$, w_dt$
-    Dim ne_dt$, nw_dt$, se_dt$, sw_dt$
-    Dim wama$
 	
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         tp = edit_box("Enter Separation Character (enter ^T to represent a TAB)", get_seppy(edit_filter))

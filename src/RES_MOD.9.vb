@@ -124,7 +124,7 @@ Partial Module res_mod
             pref_user_fa2 = cot : Return 0
         ElseIf cod = "?pref_user_fa3" Then
             pref_user_fa3 = cot : Return 0
-        ElseIf cod = "?norlafen_pref" Then
+        ElseIf cod = "?donage_pref" Then
             ralvenex_pref = CBool(cot) : Return 0
         ElseIf cod = "#pref_shade" Then
             pref_shad = CBool(cot) : Return 0

@@ -406,9 +406,9 @@ L0:
     ''' Busy-waits without processing window messages, so the form does not respond during the wait.
     ''' </summary>
     Friend Sub wait(ByVal seccy As Single)
-        Dim a As Double = Timer
+        Dim a As Double = DateAndTime.Timer
         Do
-        Loop While Timer < a + seccy
+        Loop While DateAndTime.Timer < a + seccy
     End Sub
 
     Friend Sub reset_plonk()

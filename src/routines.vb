@@ -507,13 +507,13 @@ die:
     End Function
 
     ''' <summary>
-    ''' Keeps the trailing "\", so "C:\a\b.txt" gives "C:\a\". No "\" gives "".
+    ''' Keeps the trailing "\" or "/", so "C:\a\b.txt" gives "C:\a\". No separator gives "".
     ''' </summary>
     Friend Function remove_filename(ByVal aq As String) As String
         'will return only the directory part of a full aq string
         Dim last_slash As Int16 = -1
         For X As Int16 = 1 To Len(aq)
-            If Mid(aq, X, 1) = "\" Then last_slash = X
+            If Mid(aq, X, 1) = "\" Or Mid(aq, X, 1) = "/" Then last_slash = X
         Next
         If last_slash = -1 Then Return ""
         Return Left(aq, last_slash)
@@ -637,7 +637,7 @@ die:
         'ct = 0 - global type files.   = 1 use of local files.
         'uk = 0 check for existance and return "" if it does not exist. = 1 if directory does not exist create it.
 
-        'SHGetFolderPath is essential for saving application files.  It will not work with the admin password.
+        'Environment.GetFolderPath gives the per-user folder that SHGetFolderPath gave on Windows.
         'the buffer has to be the buffer for the correct filetype of the offset.
 
         'offset 26 globaal folder.
@@ -651,7 +651,8 @@ die:
             fol = fol & Chr(0)
         Next
 
-        Dim res As Long = SHGetFolderPath(0, offset, 0, 0, fol)
+        fol = Environment.GetFolderPath(CType(offset, Environment.SpecialFolder)) & Chr(0)
+        Dim res As Long = 0
 
         If res = 0 Then 'returns zero.  
             tp = ""

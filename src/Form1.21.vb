@@ -1,0 +1,9 @@
+Partial Friend Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ' Not working yet (placeholders): Plotting to the CAD host.
+
+    Private Sub select_runna(ByVal mode As Byte)
+    End Sub
+
+End Class

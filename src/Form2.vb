@@ -1,0 +1,7 @@
+''' <summary>
+''' The plot window (dframe).
+''' </summary>
+Friend Class Form2
+    Inherits System.Windows.Forms.Form
+
+End Class
