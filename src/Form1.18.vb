@@ -15,10 +15,4 @@ Partial Friend Class Form1
     Private Sub nuk(ByVal title As String, ByVal desc As String)
     End Sub
 
-    Private Sub twanki(ByVal rowtxt As String, ByVal row As Integer)
-    End Sub
-
-    Private Sub proset(ByVal page As Byte, ByVal flag As Boolean)
-    End Sub
-
 End Class

@@ -6,4 +6,7 @@ Partial Friend Class Form1
     Private Sub select_runna(ByVal mode As Byte)
     End Sub
 
+    Private Sub twanki(ByVal rowtxt As String, ByVal row As Integer)
+    End Sub
+
 End Class
