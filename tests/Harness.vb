@@ -74,10 +74,14 @@ Friend Module Harness
                 Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", SettingsRoot)
                 Environment.SetEnvironmentVariable("XDG_DATA_HOME", SettingsRoot & "/data")
                 nornelio.My.MyProject.Forms.Form1 = Nothing
+                ' A new process starts with the grid not yet drawn.
+                no_dsp = True
+                Shown.Clear()
                 f = nornelio.My.MyProject.Forms.Form1
                 f.Show()
                 Application.DoEvents()
-                Shown.Clear()
+                ' The test host's own arguments reach the program's command line as a file name.
+                Shown.RemoveAll(Function(t) t.StartsWith("File not found." & vbCrLf & "--"))
             End Sub)
         Return f
     End Function
