@@ -621,7 +621,7 @@ Partial Friend Class Form1
         dframe.Close()
     End Sub
 
-    Private Sub i_rb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles i_rb.CheckedChanged
+    Private Sub i_rb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles i_rb.CheckedChanged, ag_rb.CheckedChanged, co_rb.CheckedChanged, d_rb.CheckedChanged, dxy_rb.CheckedChanged, e_rb.CheckedChanged, en_rb.CheckedChanged, envb.ValueChanged, lxy_rb.CheckedChanged, m_rb.CheckedChanged, nd_rb.CheckedChanged, nnf_rb.CheckedChanged, np_rb.CheckedChanged, p_rb.CheckedChanged, rd_rb.CheckedChanged, rt_rb.CheckedChanged, tg_rb.CheckedChanged, um_rb.CheckedChanged, xy_rb.CheckedChanged, dm_cb.CheckedChanged
         update_menu()
     End Sub
 

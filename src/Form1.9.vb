@@ -961,12 +961,15 @@ Partial Friend Class Form1
                 If mod_columns = 15 Then
                     Mid(p, 2, 1) = "#"
                     If Not Mid(p, 1, 1) = " " Then
-                        ' Position 1 holds a character code. The row is marked when that code
-                        ' minus 33 equals mod_data, e.g. "A" (65) matches 32. A space leaves the
-                        ' row unmarked, and every row is cleared first.
-                        If mod_data = Asc(Mid(p, 1, 1)) - 32 - 1 Then
-                            Mid(p, 2, 1) = "M"
-                        End If
+                        ' Position 1 only tells that the row has errors ("E"), so the row is
+                        ' checked again and marked when error number mod_data is among its
+                        ' errors. A space leaves the row unmarked, and every row is cleared first.
+                        hold_file(0) = p
+                        ana_tree(0, 0, 0, 0, 0, False, False)
+                        For x = 0 To 99
+                            If error_stak(x) = -1 Then Exit For
+                            If error_stak(x) = mod_data Then Mid(p, 2, 1) = "M"
+                        Next
                     End If
                 End If
 
