@@ -240,7 +240,8 @@ Partial Friend Class Form1
     ''' Overwrites the cursor row with the first copied row.
     ''' </summary>
     Private Sub rcr_menu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rcr_menu.Click, rcr2_menu.Click
-        If copy_buff_count = 0 Or total_trees = 0 Then
+        If total_trees = 0 Then Exit Sub
+        If copy_buff_count = 0 Then
             MsgBox("There are no copied rows to paste!", MsgBoxStyle.Exclamation, "Error")
             Exit Sub
         End If
