@@ -63,6 +63,10 @@ Public Class MarkModifyTests
                 Assert.Equal("5", Marked())
                 Assert.Contains("1 Rows are Marked.", Messages(f))
                 Assert.True(changes)
+                Dim saved As String = Path.Combine(SettingsRoot, "saved.axt")
+                send_a_tree(0, 7, 0, saved, 1)
+                Invoke(f, "loagup", CByte(0), saved)
+                Assert.Equal("5", Marked())
             End Sub)
         Close(f)
     End Sub
