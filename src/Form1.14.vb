@@ -104,7 +104,7 @@ Partial Friend Class Form1
         Next
     End Sub
 
-    Friend Sub clear_mess_box()
+    Friend Sub clear_mess_box() Handles cb.Click
         mess_lb.Items.Clear()
     End Sub
 
@@ -537,6 +537,14 @@ Partial Friend Class Form1
                 If export_convert(q) = save_fieldz(l, slot) Then dest_lb.Items.Add(source_lb.Items(q)) : Exit For
             Next
         Next
+        ' The list's own options are shown, without storing them back.
+        Dim keep As Boolean = avoid_elb
+        avoid_elb = True
+        For q As Short = 0 To 22
+            elb_cb.SetItemChecked(q, elb_eek(l, q))
+        Next
+        fsc.SelectedIndex = fsc_it(l)
+        avoid_elb = keep
     End Sub
 
     ' ****************************************************************************************
