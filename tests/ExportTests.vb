@@ -49,20 +49,20 @@ Public Class ExportTests
     End Function
 
     ''' <summary>
-    ''' Makes list 3 (empty at the start) hold Tag, Name and Height through the Export tab's buttons.
+    ''' Makes list 3 (empty at the start) hold the sources named through the Export tab's buttons.
     ''' </summary>
-    Private Shared Sub MakeList(ByVal f As Form1)
+    Private Shared Sub MakeList(ByVal f As Form1, ParamArray srcs() As String)
         ' A new process starts with no options; this one may keep those of an earlier test.
         For i As Integer = 0 To 22
             elb_eek(2, i) = False
         Next
         fsc_it(2) = 0
         f.exp_lb.SelectedIndex = 2
-        For Each src As String In {"Tag", "Name", "Height"}
+        For Each src As String In srcs
             f.source_lb.SelectedIndex = f.source_lb.Items.IndexOf(src)
             f.Button28.PerformClick()
         Next
-        Assert.Equal({"Tag", "Name", "Height"}, f.dest_lb.Items.Cast(Of String)().ToArray())
+        Assert.Equal(srcs, f.dest_lb.Items.Cast(Of String)().ToArray())
     End Sub
 
     <Fact>
@@ -70,7 +70,7 @@ Public Class ExportTests
         Dim f As Form1 = StartWithTwoRows("act_exp")
         Dim out As String = Path.Combine(SettingsRoot, "export.txt")
         Run(Sub()
-                MakeList(f)
+                MakeList(f, "Tag", "Name", "Height")
                 AnswerFile(f.sfd, out)
                 f.Button23.PerformClick()
                 Assert.Equal("1,Beech,16" & vbCrLf & "2,Hornbeam,9" & vbCrLf, File.ReadAllText(out))
@@ -83,7 +83,7 @@ Public Class ExportTests
     Public Sub Preview_shows_the_export_with_the_lists_options_and_each_list_keeps_its_own()
         Dim f As Form1 = StartWithTwoRows("act_exp")
         Run(Sub()
-                MakeList(f)
+                MakeList(f, "Tag", "Name", "Height")
                 ' Header line, type letter with the tag, space before joins, botanical name in brackets.
                 For Each i As Integer In {0, 1, 2, 10}
                     f.elb_cb.SetItemChecked(i, True)
@@ -107,13 +107,30 @@ Public Class ExportTests
     End Sub
 
     <Fact>
+    Public Sub Export_to_clipboard_keeps_only_rows_with_recommendations_and_joins_diameters_and_canopy()
+        Dim f As Form1 = StartWithTwoRows("act_exp")
+        Run(Sub()
+                MakeList(f, "Tag", "Diameter", "North")
+                ' Space before joins, stems after diameter, metres, canopy headings, merged canopy,
+                ' only rows with recommendations.
+                For Each i As Integer In {0, 6, 8, 9, 16, 22}
+                    f.elb_cb.SetItemChecked(i, True)
+                Next
+                f.fsc.SelectedIndex = 2
+                f.Button32.PerformClick()
+                Assert.Equal("2" & vbTab & "0.21,0.22,0.22,0.19 (4)" & vbTab & "N 2/S 6/E 4.5/W 7" & vbCrLf, Clipboard.GetText())
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub An_empty_list_or_a_cancelled_save_is_reported_and_nothing_is_written()
         Dim f As Form1 = StartWithTwoRows("act_exp")
         Run(Sub()
                 f.exp_lb.SelectedIndex = 2
                 f.Button23.PerformClick()
                 Assert.Contains("holds no fields", Shown.Single())
-                MakeList(f)
+                MakeList(f, "Tag", "Name", "Height")
                 Shown.Clear()
                 Dim before As String() = Directory.GetFiles(SettingsRoot, "*", SearchOption.AllDirectories)
                 AnswerFile(f.sfd, "")
