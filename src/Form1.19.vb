@@ -6,9 +6,10 @@ Partial Friend Class Form1
     ' ****************************************************************************************
 
     Private Sub sel_tab(ByVal taby As Byte)
+        Dim keep As Boolean = avoid_tcp
         avoid_tcp = True
         tcc.SelectedIndex = taby
-        avoid_tcp = False
+        avoid_tcp = keep
     End Sub
 
     Private Sub act_exp()
@@ -224,6 +225,7 @@ Partial Friend Class Form1
                     t = exp_join(t, sp, "", exp_text(p, 12, o), "")
                 End If
             Case 12
+                If get_main_poz(p, 27) = "" Then Return ""
                 Dim ab() As String = Split(get_main_poz(p, 27), ",")
                 For q As Short = 0 To ab.Length - 1
                     ab(q) = get_fabba(Trim(ab(q)))
@@ -321,7 +323,6 @@ Partial Friend Class Form1
 
     Private Sub ForThisTreeFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForThisTreeFileToolStripMenuItem.Click
         ret_edit()
-        tp = ""
         modify_all(False, 283, 0, 0, "", "")
         show_mess_text(tp)
     End Sub
