@@ -33,10 +33,11 @@ Partial Module res_mod
                     jimmy = jimmy & "^"
                 ElseIf kk = 13 Then
                 Else
-                    tp = tp & " "
+                    jimmy = jimmy & " "
                 End If
             Else
-                jimmy = jimmy & Mid(jim, jj, 1)
+                ' A caret, kept for line breaks, is written as a space.
+                jimmy = jimmy & If(kk = 32, " ", Mid(jim, jj, 1))
             End If
         Next jj
     End Function

@@ -188,6 +188,8 @@ Public Class ExportTests
                 f.pj_site.Text = "Old Park"
                 Assert.Equal("Old Park", proj_site)
                 Assert.True(changes)
+                ' The notes are stored on one line: breaks as carets, a tab or a caret as a space.
+                Assert.Equal("a b c" & vbCrLf & "d", jimmybak(jimmy("a" & vbTab & "b^c" & vbCrLf & "d")))
             End Sub)
         Close(f)
     End Sub
