@@ -360,6 +360,7 @@ Partial Friend Class Form1
             ' LT versions take scripts only, as asetup decides when an installation is chosen.
             If Strings.Right(Trim(acad_path_array(2, acad_current)), 2).ToUpper = "LT" Then inter_faca = 0 Else inter_faca = 1
         End If
+        target_mode = targ_face
         If inter_faca = 0 Then target_mode = 0
     End Sub
 

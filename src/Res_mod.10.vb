@@ -383,7 +383,7 @@ Partial Module res_mod
         ' The point (0, 0) means no target. In script mode an empty script is sent, and the call
         ' counts as a success.
         If gx = 0 And gy = 0 Then
-            If target_mode = 0 Then send_empty_script(0, 2)
+            If target_mode = 0 Then send_empty_script(0, targ)
             Return True
         End If
 

@@ -766,14 +766,13 @@ Friend Function get_acad_ver() As String
         Return acadver
 End Function
 ''' <summary>
-''' GetObject with no path attaches to a running instance. The object is not kept, so this only sets
-''' error_find_object when no instance is running.
+''' GetObject with no path attaches to a running instance and keeps it in acadapp; error_find_object
+''' is set when no instance is running.
 ''' </summary>
 Friend Sub find_acad_object()
         error_find_object = False
         On Error GoTo finali
-        Dim appAutoCAD As Object
-        appAutoCAD = GetObject(, "AutoCAD.Application")
+        acadapp = GetObject(, "AutoCAD.Application")
         Exit Sub
 finali:
         error_find_object = True

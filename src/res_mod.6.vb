@@ -265,7 +265,7 @@ Partial Module res_mod
         ' Trimming removes the final newline of the last -layer block so the script does not end
         ' with an extra empty line.
         jun = rem_last_nl(jun)
-        send_script(jun, napp_path & "brinovex_ae_scripts\brinovex_102_layer_ae.scr")
+        send_script(jun, napp_path & "arborcad_ae_scripts\arborcad_102_layer_ae.scr")
 
     End Sub
     Friend Function rem_last_nl(ByVal jun As String) As String

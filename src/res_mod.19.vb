@@ -1,0 +1,363 @@
+Partial Module res_mod
+
+    ' The plot run: draws the rows of the plot list (true_plot_array, acta_xy) into the CAD host,
+    ' as the tree script its custom menu runs (target_mode 0) or through its objects (target_mode 1).
+
+    Private plot_u As Double
+    Private cur_lay As String
+    Private cur_layc, cur_layct As Short
+
+    ''' <summary>
+    ''' Starts a run: the layer script and the tree script, or the host's drawing with the text
+    ''' style and layers the settings install at plot start. False when the host can not be
+    ''' reached, which has been reported.
+    ''' </summary>
+    Friend Function plot_start() As Boolean
+        plot_error_type = 0
+        plot_u = 1000 / plot_unit
+        dflw_siza = 0
+        If pref_dflw Then dflw_siza = pref_f_width / plot_unit
+        If target_mode = 0 Then
+            set_layer()
+            sw_scr = New IO.StreamWriter(IO.File.Open(napp_path & "arborcad_ae_scripts\arborcad_102_tree_ae.scr", IO.FileMode.Create))
+            Return True
+        End If
+        find_acad_object()
+        If error_find_object Then
+            MsgBox("AutoCAD is not running. Start AutoCAD with a drawing open, then plot again.", MsgBoxStyle.Critical, "Error")
+            Return False
+        End If
+        On Error GoTo comm_err
+        acaddoc = acadapp.ActiveDocument
+        If model_space Then mospace = acaddoc.ModelSpace Else mospace = acaddoc.PaperSpace
+        acadUtil = acaddoc.Utility
+        On Error GoTo 0
+        If auto_insert_tstyle And plot_to_tstyle Then install_textstyle()
+        If auto_insert_layer Then get_layer_string(0, 1)
+        Return True
+comm_err:
+        do_comm_mess()
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Ends a run: closes the tree script and reports a failed host call.
+    ''' </summary>
+    Friend Sub plot_end()
+        If target_mode = 0 Then sw_scr.Close()
+        relative = 0
+        If plot_error_type <> 0 And plot_error_type <> 999 Then
+            Form1.send_xmess("Plot stopped: " & plot_error_item & " failed (step " & plot_error_type & ").", 0)
+            do_comm_mess()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws every row of the plot list at its X/Y positions (plot adjustments applied), then the
+    ''' merged RPA outlines, and zooms to the first. Returns the number of rows with no X/Y.
+    ''' </summary>
+    Friend Function plot_trees() As Integer
+        Dim k, i, no_xy As Integer
+        Dim row As String
+        Dim zx, zy As Double
+        relative = 0
+        Form1.set_progress(True, true_plot_total, "Plotting", 0)
+        For k = 1 To true_plot_total
+            row = get_single_tree(true_plot_array(k - 1))
+            slurp(0, row, k)
+            If total_x = 0 Or total_y = 0 Then no_xy += 1
+            If Mid(row, 23, 1) = "B" And total_x > 1 Then
+                plot_boundary(row)
+            Else
+                For i = 0 To Math.Min(total_x, total_y) - 1
+                    plot_tree(row, xyz_array(0, i), xyz_array(1, i))
+                Next
+            End If
+            If zx = 0 And zy = 0 And total_x > 0 And total_y > 0 Then
+                zx = xyz_array(0, 0)
+                zy = xyz_array(1, 0)
+            End If
+            If plot_error_type <> 0 Then Exit For
+            Form1.progressit(k)
+        Next
+        Form1.set_progress(False, 0, " ", 0)
+        If plot_error_type = 0 And pref_pd2 And plot_tpz2_typa = 2 Then plot_merge()
+        If plot_error_type = 0 Then zop(0, zx, zy)
+        Return no_xy
+    End Function
+
+    ''' <summary>
+    ''' Plots row k of the plot list where the user picks. By automation the host's GetPoint picks
+    ''' and the pick is stored as the row's X/Y (when plot_read_xy is 1). By scripts the tree script
+    ''' is drawn from the point the host's Plot Tree menu picks; the plot window reads that point
+    ''' back from the host's log. False when nothing was plotted.
+    ''' </summary>
+    Friend Function plot_picked(ByVal k As Integer) As Boolean
+        Dim row As String = get_single_tree(true_plot_array(k - 1))
+        plot_man_auto = 0
+        plot_error_type = 0
+        plot_u = 1000 / plot_unit
+        If target_mode = 0 Then
+            kill_logs()
+            sw_scr = New IO.StreamWriter(IO.File.Open(napp_path & "arborcad_ae_scripts\arborcad_102_tree_ae.scr", IO.FileMode.Create))
+            relative = 2
+            wob_x = 0
+            wob_y = 0
+            plot_tree(row, 0, 0)
+            plot_end()
+            Return True
+        End If
+        plot_tag = get_main_poz(row, 0)
+        plot_name = get_main_poz(row, 1)
+        send_prompt(0)
+        If Not prompt_return Then Return False
+        plot_tree(row, picked_x, picked_y)
+        plot_end()
+        If plot_error_type <> 0 Then Return False
+        return_x = picked_x
+        return_y = picked_y
+        return_stat = 3
+        do_store_xy(0, true_plot_array(k - 1))
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Draws one row's items centred on cx, cy as the plot settings ask: for trees and groups the
+    ''' diameter circle, canopy and ultimate canopy lines, NSEW axis lines, and the RPA circles
+    ''' and polyline for the categories chosen for RPAs; then the text lines of every row.
+    ''' </summary>
+    Private Sub plot_tree(ByVal row As String, ByVal cx As Double, ByVal cy As Double)
+        Dim typ As Short = get_type_as_num(Mid(row, 3, 1))
+        Dim catt As Short = get_catty(get_main_poz(row, 7))
+        Dim n, s, e, w, r, rr As Double
+        If typ >= 2 Then load_layer_deff(98 + typ) Else load_layer_deff(catt)
+        If typ = 0 Or typ = 1 Then
+            If pref_diam Then
+                r = Form1.calc_meana2(get_main_poz(row, 3), get_main_poz(row, 4), Mid(row, 30, 1)) / 2 / plot_unit
+                If r > 0 AndAlso p_lay(lay_dia_circle, layc_dia_circle, layct_dia_circle) Then
+                    If pref_fdiam Then p_donut(cx, cy, r) Else p_circle(cx, cy, r)
+                End If
+            End If
+            n = Val(get_main_poz(row, 8)) * plot_u
+            s = Val(get_main_poz(row, 9)) * plot_u
+            e = Val(get_main_poz(row, 10)) * plot_u
+            w = Val(get_main_poz(row, 11)) * plot_u
+            If pref_canopy And n + s + e + w > 0 AndAlso p_lay(lay_canopy_line, layc_canopy_line, layct_canopy_line) Then
+                fill_outline(360 \ plot_can_points, n, s, e, w)
+                p_outline(cx, cy, plot_can_entity = 0, If(pref_dclw, pref_c_widtt / plot_unit, 0))
+            End If
+            If pref_nsew And n + s + e + w > 0 AndAlso p_lay(lay_axiss_line, layc_axiss_line, layct_axiss_line) Then
+                p_line(cx, cy, cx, cy + n)
+                p_line(cx, cy, cx + e, cy)
+                p_line(cx, cy, cx, cy - s)
+                p_line(cx, cy, cx - w, cy)
+            End If
+            n = Val(get_main_poz(row, 29)) * plot_u
+            s = Val(get_main_poz(row, 30)) * plot_u
+            e = Val(get_main_poz(row, 31)) * plot_u
+            w = Val(get_main_poz(row, 32)) * plot_u
+            If pref_canopyu And n + s + e + w > 0 AndAlso p_lay(lay_ucanopy_line, layc_ucanopy_line, layct_ucanopy_line) Then
+                fill_outline(360 \ plot_can_points, n, s, e, w)
+                p_outline(cx, cy, plot_can_entity = 0, If(pref_udclw, pref_uc_width / plot_unit, 0))
+            End If
+            r = Val(get_main_poz(row, 16)) * plot_u
+            If catt > 0 And catt < 6 AndAlso cat_merge(catt - 1) And r > 0 Then
+                If pref_pd1a AndAlso p_lay(layx_rpa_circle, laycx_rpa_circle, layctx_rpa_circle) Then p_circle(cx, cy, r)
+                If pref_pdws AndAlso p_lay(lay_rpab2_circle, layc_rpab2_circle, layct_rpab2_circle) Then p_circle(cx, cy, r + rpa_ws_val / plot_unit)
+                If rpa_ws_type = 1 Then r = r + rpa_ws_val / plot_unit
+                If pref_pd2 And plot_tpz2_typa < 2 AndAlso p_lay(lay_rpa22_line, layc_rpa22_line, layct_rpa22_line) Then
+                    If plot_tpz2_typa = 0 Then
+                        rr = r
+                        If plot_tpz2_meth = 1 Then rr = get_area_radius(plot_tpz222_point, r * r * Math.PI)
+                        fill_outline(plot_tpz222_point, rr, rr, rr, rr)
+                    Else
+                        rr = r
+                        If plot_tpz2_meth = 1 Then rr = r * Math.Sqrt(Math.PI) / 2
+                        fill_outline(0, 0, 0, 0, 0)
+                        preview_plot_array(0, 0) = -rr : preview_plot_array(0, 1) = -rr
+                        preview_plot_array(1, 0) = rr : preview_plot_array(1, 1) = -rr
+                        preview_plot_array(2, 0) = rr : preview_plot_array(2, 1) = rr
+                        preview_plot_array(3, 0) = -rr : preview_plot_array(3, 1) = rr
+                    End If
+                    p_outline(cx, cy, False, dflw_siza)
+                End If
+            End If
+        End If
+        If pref_text Then p_text_lines(row, cx, cy, Math.Max(typ, 0S))
+    End Sub
+
+    ''' <summary>
+    ''' A row of boundary style with several X/Y points: one closed polyline through them, and the
+    ''' text lines at the first point.
+    ''' </summary>
+    Private Sub plot_boundary(ByVal row As String)
+        Dim i As Short
+        Dim typ As Short = Math.Max(get_type_as_num(Mid(row, 3, 1)), 0S)
+        load_layer_deff(If(typ >= 2, 98 + typ, get_catty(get_main_poz(row, 7))))
+        If pref_bl AndAlso p_lay(lay_boundary_line, layc_boundry_line, layct_boundary_line) Then
+            fill_outline(0, 0, 0, 0, 0)
+            For i = 0 To Math.Min(Math.Min(total_x, total_y), 360S) - 1
+                preview_plot_array(i, 0) = xyz_array(0, i) - xyz_array(0, 0)
+                preview_plot_array(i, 1) = xyz_array(1, i) - xyz_array(1, 0)
+            Next
+            p_outline(xyz_array(0, 0), xyz_array(1, 0), False, pref_boundry_wid(typ) / plot_unit)
+        End If
+        If pref_text Then p_text_lines(row, xyz_array(0, 0), xyz_array(1, 0), typ)
+    End Sub
+
+    ''' <summary>
+    ''' The merged RPA outlines of the run (sort_scatt), for all categories together or one
+    ''' category at a time, with the RPA settings the preview copies into the dnp_ fields.
+    ''' </summary>
+    Private Sub plot_merge()
+        Dim c As Short
+        automation_write_plot_all_flag = True
+        dnp_tpz_ws_type = rpa_ws_type
+        ws_offset = rpa_ws_val
+        dnp_rpa_meth = plot_tpz2_meth
+        dnp_side2 = 360 / plot_tpz2m_point
+        If cat_mergar Then
+            load_layer_deff(0)
+            sort_scatt(plot_tpz2m_point)
+        Else
+            For c = 1 To 5
+                cat_mergar_count = c
+                load_layer_deff(c)
+                If plot_error_type = 0 Then sort_scatt(plot_tpz2m_point)
+            Next
+        End If
+        automation_write_plot_all_flag = False
+    End Sub
+
+    ''' <summary>
+    ''' Text lines of the row in the order of text_plat_order (codes as tdoo lists them), from the
+    ''' offset point up and to the right of cx, cy downwards, in the sizes of style st.
+    ''' </summary>
+    Private Sub p_text_lines(ByVal row As String, ByVal cx As Double, ByVal cy As Double, ByVal st As Short)
+        Dim fld() As Short = {-1, 0, 1, 7, 3, 5, 2, 16, 17, 6, 19, 28, 18, 27, 45}
+        Dim h As Double = pref_stxt_height(st) / plot_unit
+        Dim off As Double = pref_txt_offset(st) / plot_unit
+        Dim sty As String = ""
+        Dim i, c As Short
+        Dim t As String
+        If plot_to_tstyle Then sty = text_style_name
+        cy = cy + off
+        For i = 0 To 9
+            c = text_plat_order(i, 0)
+            If c < 1 Or c > 14 Then Continue For
+            t = get_main_poz(row, fld(c))
+            If c = 13 Then t = get_fabba(t)
+            If c = 14 Then t = Trim(t & " " & get_main_poz(row, 46))
+            If t = "" OrElse Not p_lay(lay_line1_text, layc_line1_text, layct_line1_text) Then Continue For
+            If target_mode = 0 Then
+                sw_scr.Write("text" & nl)
+                If sty <> "" Then sw_scr.Write("s" & nl & sty & nl)
+                sw_scr.Write(scr_pt(cx + off, cy) & h & nl & "0" & nl & t & nl)
+            Else
+                dsp_text_line(cx + off, cy, h, t, sty)
+                p_done()
+            End If
+            cy = cy - h * 1.5
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Puts the first cnt rows of preview_plot_array on the outline of the spreads n, s, e, w at
+    ''' even bearings from north; the rest of the 360 rows become gaps (-1, -1).
+    ''' </summary>
+    Private Sub fill_outline(ByVal cnt As Short, ByVal n As Double, ByVal s As Double, ByVal e As Double, ByVal w As Double)
+        Dim i As Short
+        For i = 0 To 359
+            preview_plot_array(i, 0) = -1
+            preview_plot_array(i, 1) = -1
+            If i < cnt Then
+                get_xy_dub(i * 360 / cnt, n, s, e, w)
+                preview_plot_array(i, 0) = pixel_x
+                preview_plot_array(i, 1) = pixel_y
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A script point; with relative 2 it is the step from the last point written, whose negation
+    ''' wob_x, wob_y keep, as scatty writes it.
+    ''' </summary>
+    Private Function scr_pt(ByVal x As Double, ByVal y As Double) As String
+        If relative <> 2 Then Return x & "," & y & nl
+        scr_pt = "@" & (wob_x + x) & "," & (wob_y + y) & nl
+        wob_x = -x
+        wob_y = -y
+    End Function
+
+    ''' <summary>
+    ''' Puts the next item on a layer: the layer commands in the script, or the layer made in the
+    ''' host (hooray_FULL) and given to the item once drawn (p_done). False after a failure.
+    ''' </summary>
+    Private Function p_lay(ByVal lay As String, ByVal layc As Short, ByVal layct As Short) As Boolean
+        If plot_error_type <> 0 Then Return False
+        cur_lay = lay
+        cur_layc = layc
+        cur_layct = layct
+        If target_mode = 0 Then
+            sw_scr.Write(hooray(lay, layc, layct))
+            Return True
+        End If
+        hooray_FULL(lay, layc, layct)
+        Return plot_error_type = 0
+    End Function
+
+    Private Sub p_done()
+        If target_mode = 1 And plot_error_type = 0 Then set_obj_layer(cur_lay, cur_layc, cur_layct)
+    End Sub
+
+    Private Sub p_circle(ByVal x As Double, ByVal y As Double, ByVal r As Double)
+        If target_mode = 0 Then
+            sw_scr.Write("circle" & nl & scr_pt(x, y) & r & nl)
+        Else
+            draw_circle(x, y, r)
+            p_done()
+        End If
+    End Sub
+
+    Private Sub p_donut(ByVal x As Double, ByVal y As Double, ByVal r As Double)
+        If target_mode = 0 Then
+            sw_scr.Write("donut" & nl & "0" & nl & r * 2 & nl & scr_pt(x, y) & nl)
+        Else
+            draw_donat_circla(x, y, r, r)
+            p_done()
+        End If
+    End Sub
+
+    Private Sub p_line(ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double)
+        If target_mode = 0 Then
+            sw_scr.Write("line" & nl & scr_pt(x1, y1) & scr_pt(x2, y2) & nl)
+        Else
+            draw_line(x1, y1, x2, y2)
+            p_done()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A closed outline through the points of preview_plot_array rows 0 to 359, offsets from x, y:
+    ''' a spline when spl, else a polyline of width wid.
+    ''' </summary>
+    Private Sub p_outline(ByVal x As Double, ByVal y As Double, ByVal spl As Boolean, ByVal wid As Double)
+        Dim i As Short
+        Dim first As Boolean = True
+        If target_mode = 1 Then
+            If spl Then draw_spline_array(x, y, 0, 0, 0) Else draw_poly_array(x, y, 0, wid, 0)
+            p_done()
+            Exit Sub
+        End If
+        sw_scr.Write(If(spl, "spline", "pline") & nl)
+        For i = 0 To 359
+            If preview_plot_array(i, 0) = -1 And preview_plot_array(i, 1) = -1 Then Continue For
+            sw_scr.Write(scr_pt(x + preview_plot_array(i, 0), y + preview_plot_array(i, 1)))
+            If first And Not spl And wid <> 0 Then sw_scr.Write("W" & nl & wid & nl & wid & nl)
+            first = False
+        Next
+        ' A closed spline asks for its tangent, which an empty line answers.
+        sw_scr.Write("c" & nl & If(spl, nl, ""))
+    End Sub
+
+End Module

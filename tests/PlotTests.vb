@@ -1,0 +1,174 @@
+Imports nornelio
+
+Public Class PlotTests
+    ''' <summary>
+    ''' A tree row: category A1, spreads N 2, S 3, E 4, W 5, RPA radius 6; flags "P" plot, "D"
+    ''' disabled.
+    ''' </summary>
+    Private Function tree_row(ByVal tag As String, ByVal flags As String, ByVal x As String, ByVal y As String) As String
+        Dim h As String = " #T" & New String("#"c, line_header_len - 3)
+        Dim f(line_field_len - 1) As String
+        If flags.Contains("D") Then Mid(h, 20, 1) = "D"
+        If flags.Contains("P") Then Mid(h, 21, 1) = "P"
+        Mid(h, 23, 1) = "T"
+        f(0) = tag : f(1) = "Oak" : f(7) = "A1"
+        f(5) = "10" : f(8) = "2" : f(9) = "3" : f(10) = "4" : f(11) = "5" : f(16) = "6"
+        f(22) = x : f(23) = y
+        Return h & String.Join("~", f) & "~"
+    End Function
+
+    ''' <summary>
+    ''' Starts the program on the given rows (through its recovery of a working list), with the
+    ''' RPA radius taken as entered and, for automation, a full host installation chosen.
+    ''' </summary>
+    Private Function start_on(ByVal auto As Boolean, ParamArray rows() As String) As Form1
+        Dim f As Form1 = Start()
+        Run(Sub()
+                File.WriteAllLines(settings("arborcad_recover.txt"), rows)
+                Invoke(f, "get_recoverya")
+                auto_calc_pdd = False
+                acad_total = 1
+                acad_path_array(2, 0) = "2010"
+                Invoke(f, "load_gear")
+                Invoke(f, "update_menu")
+                If auto Then f.menu_plot_auto.PerformClick()
+            End Sub)
+        Return f
+    End Function
+
+    Private Function settings(ByVal name As String) As String
+        Return napp_path.Replace("\", "/") & name
+    End Function
+
+    Private Function drawn(ByVal host As cad_host) As String()
+        Return host.ents.Select(Function(e) e.line()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Plot_by_scripts_writes_the_layer_script_and_each_plotted_row_into_the_tree_script()
+        Dim f As Form1 = start_on(False, tree_row("1", "P", "100", "200"), tree_row("3", "", "300", "400"), tree_row("4", "PD", "500", "600"))
+        Run(Sub()
+                f.plot_am.PerformClick()
+                Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
+                Assert.Contains("spline" & nl & "100,202" & nl, scr)
+                Assert.Contains("line" & nl & "100,200" & nl & "104,200" & nl, scr)
+                Assert.Contains("circle" & nl & "100,200" & nl & "6" & nl, scr)
+                Assert.Contains("text" & nl & "s" & nl & text_style_name & nl & "100.4,200.4" & nl & "0.5" & nl & "0" & nl & "1" & nl, scr)
+                Assert.DoesNotContain("300,", scr)
+                Assert.DoesNotContain("500,", scr)
+                Assert.Contains("-layer", File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_layer_ae.scr")))
+                Assert.Contains("zoom" & nl & "w", File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_zoom_ae.scr")))
+                Assert.True(dframe.Visible)
+                Assert.Equal(1, dframe.tree_lb.Items.Count)
+                Assert.True(f.acad_dmenu2.Visible)
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_by_automation_draws_the_rows_on_layers_into_the_running_host()
+        Dim f As Form1 = start_on(True, tree_row("1", "P", "100", "200"), tree_row("2", "P", "150", "250"))
+        Run(Sub()
+                Dim host As cad_host = CType(CreateObject("AutoCAD.Application"), cad_host)
+                f.plot_am.PerformClick()
+                Dim d() As String = drawn(host)
+                Assert.Equal(2, d.Count(Function(l) l.StartsWith("spline model")))
+                Assert.Equal(8, d.Count(Function(l) l.StartsWith("line model")))
+                Assert.Single(d, Function(l) l.StartsWith("circle") And l.Contains("centre 100,200,0 radius 6 "))
+                Assert.Single(d, Function(l) l.Contains("at 150.4,250.4,0 height 0.5 text 2 "))
+                Assert.All(host.ents, Sub(e) Assert.Contains(host.layers, Function(l) l.name = e.Layer))
+                Assert.All(host.ents, Sub(e) Assert.Equal(256, e.Color))
+                Assert.Contains(host.styles, Function(s) s.name = text_style_name)
+                Assert.Contains(d(0), File.ReadAllLines(settings("cad_host_drawing.txt")))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_this_tree_draws_the_cursor_row_alone()
+        Dim f As Form1 = start_on(True, tree_row("1", "P", "100", "200"), tree_row("2", "P", "150", "250"))
+        Run(Sub()
+                Dim host As cad_host = CType(CreateObject("AutoCAD.Application"), cad_host)
+                current_tree = 2
+                Invoke(f, "plot2_but_Click", f, EventArgs.Empty)
+                Dim d() As String = drawn(host)
+                Assert.Single(d, Function(l) l.StartsWith("circle"))
+                Assert.All(d.Where(Function(l) l.StartsWith("text")), Sub(l) Assert.Contains("at 150.4,", l))
+                Assert.Equal(1, dframe.tree_lb.Items.Count)
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_method_items_choose_automation_only_for_a_full_installation()
+        Dim f As Form1 = start_on(False)
+        Run(Sub()
+                acad_path_array(2, 0) = "2010 LT"
+                Invoke(f, "load_gear")
+                Invoke(f, "update_menu")
+                Assert.False(f.menu_plot_auto.Enabled)
+                f.menu_plot_auto.PerformClick()
+                Assert.Equal(0, CInt(target_mode))
+                acad_path_array(2, 0) = "2010"
+                Invoke(f, "load_gear")
+                Invoke(f, "update_menu")
+                f.menu_plot_auto.PerformClick()
+                Assert.Equal(1, CInt(target_mode))
+                Assert.True(f.menu_plot_auto.Checked And Not f.menu_plot_script.Checked)
+                f.menu_plot_script.PerformClick()
+                Assert.Equal(0, CInt(targ_face))
+                Assert.True(f.menu_plot_script.Checked And Not f.menu_plot_auto.Checked)
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_reports_no_rows_to_plot_and_a_host_that_is_not_running()
+        Dim f As Form1 = start_on(True, tree_row("1", "", "100", "200"), tree_row("2", "PD", "150", "250"), tree_row("3", "P", "10", "20"))
+        Run(Sub()
+                cad_host.running = Nothing
+                current_tree = 1
+                Invoke(f, "plot2_but_Click", f, EventArgs.Empty)
+                Assert.StartsWith("There are no rows to plot", Assert.Single(Shown))
+                f.plot_am.PerformClick()
+                Assert.StartsWith("AutoCAD is not running", Shown.Last())
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_window_plots_a_row_by_script_from_the_pick_and_stores_the_picked_point()
+        Dim f As Form1 = start_on(False, tree_row("1", "P", "", ""))
+        Run(Sub()
+                f.plot_am.PerformClick()
+                Assert.Contains("1 row(s) have no X/Y", String.Join(nl, f.mess_lb.Items.Cast(Of Object)()))
+                dframe.plot_but.PerformClick()
+                Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
+                Assert.Contains("spline" & nl & "@0,2" & nl, scr)
+                File.WriteAllText(settings("arborcad_ae_log/acad.log"), "Command: id Specify point:  X = 30.0000     Y = 40.0000     Z = 0.0000" & nl)
+                Dim t As Date = Now.AddSeconds(5)
+                Do While get_main_poz(Rows()(0), 22) = "" And Now < t
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+                Assert.Equal("30", get_main_poz(Rows()(0), 22))
+                Assert.Equal("40", get_main_poz(Rows()(0), 23))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_window_plots_a_row_by_automation_where_the_host_picks()
+        Dim f As Form1 = start_on(True, tree_row("1", "P", "", ""))
+        Run(Sub()
+                Dim host As cad_host = CType(CreateObject("AutoCAD.Application"), cad_host)
+                f.plot_am.PerformClick()
+                Assert.Empty(host.ents)
+                host.pick = {30, 40, 0}
+                dframe.plot_but.PerformClick()
+                Assert.Single(drawn(host), Function(l) l.Contains("centre 30,40,0 radius 6 "))
+                Assert.Equal("30", get_main_poz(Rows()(0), 22))
+            End Sub)
+        Close(f)
+    End Sub
+End Class
