@@ -100,7 +100,7 @@ Public Class PlotTests
     End Sub
 
     <Fact>
-    Public Sub Plot_method_items_choose_automation_only_for_a_full_installation()
+    Public Sub Plot_method_items_choose_automation_only_for_a_full_installation_and_the_choice_is_kept()
         Dim f As Form1 = start_on(False)
         Run(Sub()
                 acad_path_array(2, 0) = "2010 LT"
@@ -113,10 +113,14 @@ Public Class PlotTests
                 Invoke(f, "load_gear")
                 Invoke(f, "update_menu")
                 f.menu_plot_auto.PerformClick()
-                Assert.Equal(1, CInt(target_mode))
                 Assert.True(f.menu_plot_auto.Checked And Not f.menu_plot_script.Checked)
+            End Sub)
+        Close(f)
+        f = Start(False)
+        Run(Sub()
+                Assert.Equal(1, CInt(target_mode))
                 f.menu_plot_script.PerformClick()
-                Assert.Equal(0, CInt(targ_face))
+                Assert.Equal(0, CInt(target_mode))
                 Assert.True(f.menu_plot_script.Checked And Not f.menu_plot_auto.Checked)
             End Sub)
         Close(f)
@@ -142,6 +146,7 @@ Public Class PlotTests
         Run(Sub()
                 f.plot_am.PerformClick()
                 Assert.Contains("1 row(s) have no X/Y", String.Join(nl, f.mess_lb.Items.Cast(Of Object)()))
+                Assert.Contains("-layer", File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_layer_ae.scr")))
                 dframe.plot_but.PerformClick()
                 Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
                 Assert.Contains("spline" & nl & "@0,2" & nl, scr)
