@@ -2,7 +2,6 @@
 ' members the program calls, keeps what it is asked to draw (layers, text styles, each entity with
 ' its points copied, layer and colour) and writes it as plain lines to cad_host_drawing.txt in the
 ' program's settings folder after each change. The last one made is the running host.
-Imports System.Globalization
 
 <System.Runtime.InteropServices.ProgId("AutoCAD.Application")>
 Public Class cad_host
@@ -26,7 +25,7 @@ Public Class cad_host
     End Sub
 
     Friend Shared Function nums(ByVal v As Double()) As String
-        Return String.Join(",", Array.ConvertAll(v, Function(d) d.ToString(CultureInfo.InvariantCulture)))
+        Return String.Join(",", Array.ConvertAll(v, Function(d) d.ToString(Globalization.CultureInfo.InvariantCulture)))
     End Function
 
     Friend Sub save()
