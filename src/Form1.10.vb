@@ -610,7 +610,7 @@ Partial Friend Class Form1
     ''' </summary>
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event Handler</param>
-    Private Sub name_tb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub name_tb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nam_lb.TextChanged
         ' Each detail edit runs chk_edit_err again, so errors are re-checked on every change.
         Call chk_edit_err()
     End Sub
@@ -1033,7 +1033,7 @@ Partial Friend Class Form1
     ''' </summary>
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event Handler</param>
-    Private Sub pc_tb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub pc_tb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pc_combo.TextChanged
         Call chk_edit_err()
     End Sub
     ''' <summary>
@@ -1041,7 +1041,7 @@ Partial Friend Class Form1
     ''' </summary>
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event Handler</param>
-    Private Sub le_tb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub le_tb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles le_combo.TextChanged
         Call chk_edit_err()
     End Sub
     ''' <summary>

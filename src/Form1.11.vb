@@ -342,43 +342,43 @@ Partial Friend Class Form1
         chk_edit_err()
     End Sub
 
-    Private Sub une_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub une_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles une_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub unw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub unw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unw_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub use_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub use_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles use_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub usw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub usw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles usw_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub csne_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csne_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csne_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub csnw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csnw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csnw_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub csse_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csse_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csse_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub cssw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cssw_co_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cssw_co.TextChanged
         chk_edit_err()
     End Sub
 
-    Private Sub une_co_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub une_co_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles une_co.SelectedIndexChanged
 
     End Sub
 
-    Private Sub unw_co_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub unw_co_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unw_co.SelectedIndexChanged
 
     End Sub
 
@@ -503,7 +503,7 @@ Partial Friend Class Form1
         tcc2.SelectedIndex = 1
     End Sub
 
-    Private Sub Button64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button64.Click
+    Private Sub Button64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button64.Click, gne_menu.Click
         ret_edit()
         ' Starts the error search from the row after the current one.
         show_error(current_tree + 1, True)
@@ -564,7 +564,7 @@ Partial Friend Class Form1
 
     End Sub
 
-    Private Sub CreateErrorReportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateErrorReportToolStripMenuItem1.Click
+    Private Sub CreateErrorReportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateErrorReportToolStripMenuItem1.Click, CreateErrorReportToolStripMenuItem.Click
         ret_edit()
         sement(4)
         chk_all_errorz(True, True, 2, False, False, False)
