@@ -205,9 +205,12 @@ Public Class EditTests
     End Sub
 
     <Fact>
-    Public Sub Tabs_open_their_pane_and_Close_closes_the_tool_window()
+    Public Sub Tabs_open_their_pane_the_preview_draws_and_Close_closes_the_tool_window()
         Dim f As Form1 = Open(1)
         Run(Sub()
+                f.tcc2.SelectedIndex = 2
+                Assert.Equal(812S, master_2)
+                Assert.NotNull(f.xrb.Image)
                 Invoke(f, "sement", CByte(4))
                 Assert.Equal(4, f.tcc.SelectedIndex)
                 Assert.True(f.tcc.Visible)
