@@ -119,6 +119,8 @@ Public Class MarkModifyTests
                 f.xz.PerformClick()
                 Assert.Contains("Marked Row Listing.", Messages(f))
                 Assert.Contains("S 3" & vbTab & "Common Lime", Messages(f))
+                ' The listing opened the Messages tab; the user goes back to Marking.
+                f.tcc.SelectedIndex = 2
                 f.i_rb.Checked = True
                 f.xz.PerformClick()
                 Assert.Equal("1,2,4,5", Marked())
@@ -213,16 +215,21 @@ Public Class MarkModifyTests
                 Assert.Contains(Shown, Function(s) s.StartsWith("A File Error has occurred."))
                 Invoke(f, "load_dxff", dxf)
                 Assert.Equal({"1", "2", "2", "9"}, f.dxf_lb.Items.Cast(Of String).Select(Function(s) s.Split(vbTab)(0)).ToArray())
+                f.tcc.SelectedIndex = 3
                 f.sdxf_1.PerformClick()
                 Assert.Contains("2  (8.5,9)", Messages(f))
+                f.tcc.SelectedIndex = 3
                 f.sdxf_2.PerformClick()
                 Assert.Equal({"3", "4", "5"}, f.mess_lb.Items.Cast(Of Object).Skip(4).Take(3).Select(Function(o) CStr(o)).ToArray())
+                f.tcc.SelectedIndex = 3
                 f.sdxf_4.PerformClick()
                 Assert.Contains("1   13.92839", Messages(f))
+                f.tcc.SelectedIndex = 3
                 f.sdxf_3.PerformClick()
                 Assert.Equal({"5", "7"}, {get_main_poz(Rows()(0), 22), get_main_poz(Rows()(0), 23)})
                 Assert.Equal("10", get_main_poz(Rows()(1), 22))
                 Assert.True(changes)
+                f.tcc.SelectedIndex = 3
                 f.sdxf_5.PerformClick()
                 Assert.Equal(0, f.dxf_lb.Items.Count)
             End Sub)
