@@ -438,7 +438,7 @@ Partial Friend Class Form1
     ''' </summary>
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event Handler</param>
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click, ToolStripMenuItem1.Click
 
         save_arbf(0)
 

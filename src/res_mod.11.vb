@@ -317,7 +317,7 @@ Partial Module res_mod
                     old_sr = New System.IO.StreamReader(napp_path & "arborcad_file_temp.tmp")
 
                     If moge = 18 Then copy_from = current_tree - 1
-                    If moge = 19 Then copy_from = current_tree
+                    If moge = 19 Then copy_from = Math.Min(current_tree, total_trees)
                     For xy = 1 To copy_from
                         tp = old_sr.ReadLine
                         sw.WriteLine(tp)
