@@ -246,14 +246,7 @@ Partial Friend Class Form1
         ' Return 2 or 3: no row named its type; 1 or 3: no row named its plot status.
         If modify_all(False, 1014, 0, 0, "", "") = 1 Then modify_all(True, 16, 0, 0, "Set Tree Type", "")
         If r = 1 Or r = 3 Then modify_all(True, 6, 0, 0, "Set for Plotting", "")
-        If modify_all(False, 1015, 0, 0, "", "") = 1 Then
-            If do_changes_diaga("stemz", 0) Then modify_all(True, 17, 0, 0, "Set Stem Count", "")
-        End If
-        modify_all(True, 1000, 0, 0, "Convert Codes", "")
-        modify_all(True, 1998, 0, 0, "Resolve Diameters", "")
-        chk_all_errorz(True, True, 0, False, False, False)
-        If meter_possa > 0 Then do_dia_conv(1)
-        If unres_poss > 0 Then do_unres_moda(1)
+        tidy_loaded()
 
         curry_file = fname
         user_load_path = remove_filename(fname)
@@ -265,6 +258,21 @@ Partial Friend Class Form1
         dsp_scrn()
         Return True
     End Function
+
+    ''' <summary>
+    ''' Brings rows just read in line: stem counts, old codes and diameter types, then checks them
+    ''' and asks the two load-time questions.
+    ''' </summary>
+    Private Sub tidy_loaded()
+        If modify_all(False, 1015, 0, 0, "", "") = 1 Then
+            If do_changes_diaga("stemz", 0) Then modify_all(True, 17, 0, 0, "Set Stem Count", "")
+        End If
+        modify_all(True, 1000, 0, 0, "Convert Codes", "")
+        modify_all(True, 1998, 0, 0, "Resolve Diameters", "")
+        chk_all_errorz(True, True, 0, False, False, False)
+        If meter_possa > 0 Then do_dia_conv(1)
+        If unres_poss > 0 Then do_unres_moda(1)
+    End Sub
 
     ''' <summary>
     ''' Puts fname at the top of the recent file list, dropping an older entry for the same file.

@@ -212,14 +212,7 @@ Partial Friend Class Form1
         changes = True
         ReDim text_sel(total_trees)
         text_sel_buff_size = total_trees
-        If modify_all(False, 1015, 0, 0, "", "") = 1 Then
-            If do_changes_diaga("stemz", 0) Then modify_all(True, 17, 0, 0, "Set Stem Count", "")
-        End If
-        modify_all(True, 1000, 0, 0, "Convert Codes", "")
-        modify_all(True, 1998, 0, 0, "Resolve Diameters", "")
-        chk_all_errorz(True, True, 0, False, False, False)
-        If meter_possa > 0 Then do_dia_conv(1)
-        If unres_poss > 0 Then do_unres_moda(1)
+        tidy_loaded()
         If main_cont = 1 And tcc.SelectedIndex = details_taby Then act_edit()
         dsp_scrn()
     End Sub
