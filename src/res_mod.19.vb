@@ -123,46 +123,59 @@ comm_err:
 
     ''' <summary>
     ''' Draws one row's items centred on cx, cy as the plot settings ask: for trees and groups the
-    ''' diameter circle, canopy and ultimate canopy lines, NSEW axis lines, and the RPA circles
-    ''' and polyline for the categories chosen for RPAs; then the text lines of every row.
+    ''' shade segments, diameter circle, canopy line and hatch, NSEW axis lines, FSB bearing line,
+    ''' ultimate canopy line, the RPA circles and polyline, the category symbol and its outline and
+    ''' the remove/retain symbol, each for the categories chosen for it; then the text lines of
+    ''' every row.
     ''' </summary>
     Private Sub plot_tree(ByVal row As String, ByVal cx As Double, ByVal cy As Double)
         Dim typ As Short = get_type_as_num(Mid(row, 3, 1))
         Dim catt As Short = get_catty(get_main_poz(row, 7))
-        Dim n, s, e, w, r, rr As Double
+        Dim cat_ok As Boolean = catt > 0 And catt < 6
+        Dim lw As Double = If(pref_sym_line_switch, pref_sym_linesize / plot_unit, 0)
+        Dim sp() As Double
+        Dim i As Integer
+        Dim r, rr As Double
         If typ >= 2 Then load_layer_deff(98 + typ) Else load_layer_deff(catt)
         If typ = 0 Or typ = 1 Then
+            If cat_ok AndAlso cat_ss_flag(catt - 1) Then
+                r = Val(get_main_poz(row, 5)) * plot_u
+                If pref_shad And r > 0 AndAlso p_lay(lay_shadow_line, layc_shadow_line, layct_shadow_line) Then p_shade(cx, cy, r, If(pref_dslw, pref_s_width / plot_unit, 0))
+                r = Val(get_main_poz(row, 28)) * plot_u
+                If pref_ushade And r > 0 AndAlso p_lay(lay_ushadow_line, layc_ushadow_line, layct_ushadow_line) Then p_shade(cx, cy, r, If(pref_udslw, pref_us_width / plot_unit, 0))
+            End If
             If pref_diam Then
                 r = Form1.calc_meana2(get_main_poz(row, 3), get_main_poz(row, 4), Mid(row, 30, 1)) / 2 / plot_unit
                 If r > 0 AndAlso p_lay(lay_dia_circle, layc_dia_circle, layct_dia_circle) Then
-                    If pref_fdiam Then p_donut(cx, cy, r) Else p_circle(cx, cy, r)
+                    If pref_fdiam Then p_donut(cx, cy, r, 0) Else p_circle(cx, cy, r)
                 End If
             End If
-            n = Val(get_main_poz(row, 8)) * plot_u
-            s = Val(get_main_poz(row, 9)) * plot_u
-            e = Val(get_main_poz(row, 10)) * plot_u
-            w = Val(get_main_poz(row, 11)) * plot_u
-            If pref_canopy And n + s + e + w > 0 AndAlso p_lay(lay_canopy_line, layc_canopy_line, layct_canopy_line) Then
-                fill_outline(360 \ plot_can_points, n, s, e, w)
-                p_outline(cx, cy, plot_can_entity = 0, If(pref_dclw, pref_c_widtt / plot_unit, 0))
+            sp = spreads(row, 8)
+            If pref_canopy And canopy_m(sp) >= 0 AndAlso p_lay(lay_canopy_line, layc_canopy_line, layct_canopy_line) Then
+                p_canopy(cx, cy, sp, If(pref_dclw, pref_c_widtt / plot_unit, 0))
             End If
-            If pref_nsew And n + s + e + w > 0 AndAlso p_lay(lay_axiss_line, layc_axiss_line, layct_axiss_line) Then
-                p_line(cx, cy, cx, cy + n)
-                p_line(cx, cy, cx + e, cy)
-                p_line(cx, cy, cx, cy - s)
-                p_line(cx, cy, cx - w, cy)
+            If pref_hatch And canopy_m(sp) >= 0 AndAlso p_lay(lay_canopy_hatch, layc_canopy_hatch, layct_canopy_hatch) Then p_hatch(cx, cy, sp)
+            If pref_nsew And sp(0) + sp(2) + sp(4) + sp(6) > 0 AndAlso p_lay(lay_axiss_line, layc_axiss_line, layct_axiss_line) Then
+                p_line(cx, cy, cx, cy + sp(0))
+                p_line(cx, cy, cx + sp(2), cy)
+                p_line(cx, cy, cx, cy - sp(4))
+                p_line(cx, cy, cx - sp(6), cy)
             End If
-            n = Val(get_main_poz(row, 29)) * plot_u
-            s = Val(get_main_poz(row, 30)) * plot_u
-            e = Val(get_main_poz(row, 31)) * plot_u
-            w = Val(get_main_poz(row, 32)) * plot_u
-            If pref_canopyu And n + s + e + w > 0 AndAlso p_lay(lay_ucanopy_line, layc_ucanopy_line, layct_ucanopy_line) Then
-                fill_outline(360 \ plot_can_points, n, s, e, w)
-                p_outline(cx, cy, plot_can_entity = 0, If(pref_udclw, pref_uc_width / plot_unit, 0))
+            ' The FSB bearing line runs from the stem to the canopy line in the bearing's direction.
+            i = Array.IndexOf({"N", "NE", "E", "SE", "S", "SW", "W", "NW"}, UCase(Trim(get_main_poz(row, 46)))) * 45
+            If pref_fsb And i >= 0 AndAlso canopy_m(sp) >= 0 Then
+                fill_canopy(360, sp)
+                r = Math.Sqrt(preview_plot_array(i, 0) ^ 2 + preview_plot_array(i, 1) ^ 2)
+                If r > 0 AndAlso p_lay(lay_fsb_line, layc_fsb_line, layct_fsb_line) Then p_wline(cx, cy, cx + Math.Sin(i * one_degree) * r, cy + Math.Cos(i * one_degree) * r, 0)
+            End If
+            sp = spreads(row, 29)
+            If pref_canopyu And cat_ok AndAlso cat_uc_flag(catt - 1) And canopy_m(sp) >= 0 AndAlso p_lay(lay_ucanopy_line, layc_ucanopy_line, layct_ucanopy_line) Then
+                p_canopy(cx, cy, sp, If(pref_udclw, pref_uc_width / plot_unit, 0))
             End If
             r = Val(get_main_poz(row, 16)) * plot_u
-            If catt > 0 And catt < 6 AndAlso cat_merge(catt - 1) And r > 0 Then
+            If cat_ok AndAlso cat_merge(catt - 1) And r > 0 Then
                 If pref_pd1a AndAlso p_lay(layx_rpa_circle, laycx_rpa_circle, layctx_rpa_circle) Then p_circle(cx, cy, r)
+                If pref_pd20 AndAlso p_lay(lay_rpa20_circle, layc_rpa20_circle, layct_rpa20_circle) Then p_circle(cx, cy, r * 0.2)
                 If pref_pdws AndAlso p_lay(lay_rpab2_circle, layc_rpab2_circle, layct_rpab2_circle) Then p_circle(cx, cy, r + rpa_ws_val / plot_unit)
                 If rpa_ws_type = 1 Then r = r + rpa_ws_val / plot_unit
                 If pref_pd2 And plot_tpz2_typa < 2 AndAlso p_lay(lay_rpa22_line, layc_rpa22_line, layct_rpa22_line) Then
@@ -180,6 +193,18 @@ comm_err:
                         preview_plot_array(3, 0) = -rr : preview_plot_array(3, 1) = rr
                     End If
                     p_outline(cx, cy, False, dflw_siza)
+                End If
+            End If
+            p_symbol(get_sym_type(catt), typ, cx, cy, lw)
+            If pref_rrr AndAlso (cat_ok Or plot_rr_method < 2) Then
+                r = pref_rsize / plot_unit / 2
+                If get_rr(catt - 1) = 1 Then
+                    If p_lay(lay_remove_symbol, layc_remove_symbol, layct_remove_symbol) Then
+                        p_wline(cx - r, cy - r, cx + r, cy + r, lw)
+                        p_wline(cx - r, cy + r, cx + r, cy - r, lw)
+                    End If
+                ElseIf p_lay(lay_retain_symbol, layc_retain_symbol, layct_retain_symbol) Then
+                    p_ring(cx, cy, r, lw)
                 End If
             End If
         End If
@@ -319,11 +344,14 @@ comm_err:
         End If
     End Sub
 
-    Private Sub p_donut(ByVal x As Double, ByVal y As Double, ByVal r As Double)
+    ''' <summary>
+    ''' A donut of outer radius r and inner radius ir (0: a filled circle).
+    ''' </summary>
+    Private Sub p_donut(ByVal x As Double, ByVal y As Double, ByVal r As Double, ByVal ir As Double)
         If target_mode = 0 Then
-            sw_scr.Write("donut" & nl & "0" & nl & r * 2 & nl & scr_pt(x, y) & nl)
+            sw_scr.Write("donut" & nl & ir * 2 & nl & r * 2 & nl & scr_pt(x, y) & nl)
         Else
-            draw_donat_circla(x, y, r, r)
+            draw_donat(x, y, r, ir)
             p_done()
         End If
     End Sub
@@ -358,6 +386,185 @@ comm_err:
         Next
         ' A closed spline asks for its tangent, which an empty line answers.
         sw_scr.Write("c" & nl & If(spl, nl, ""))
+    End Sub
+
+    ''' <summary>
+    ''' The eight spreads of the row from field f on (N, S, E, W, then NE, NW, SE, SW) in plot
+    ''' units, in compass order N, NE, E, SE, S, SW, W, NW.
+    ''' </summary>
+    Private Function spreads(ByVal row As String, ByVal f As Short) As Double()
+        Dim o() As Short = {0, 4, 2, 6, 1, 7, 3, 5}
+        Return Array.ConvertAll(o, Function(i) Val(get_main_poz(row, f + i)) * plot_u)
+    End Function
+
+    ''' <summary>
+    ''' The canopy method (plot_can_method) that the spreads sp allow, -1 when they give no line:
+    ''' 3 (any available) becomes 2 with both the N, S, E, W and the NE, NW, SE, SW spreads, else
+    ''' 1 or 0 for the set given.
+    ''' </summary>
+    Private Function canopy_m(ByVal sp() As Double) As Short
+        Dim card As Boolean = sp(0) + sp(2) + sp(4) + sp(6) > 0
+        Dim diag As Boolean = sp(1) + sp(3) + sp(5) + sp(7) > 0
+        If plot_can_method = 1 Then Return If(diag, 1S, -1S)
+        If plot_can_method = 2 Then Return If(card Or diag, 2S, -1S)
+        If plot_can_method = 3 And diag Then Return If(card, 2S, 1S)
+        If plot_can_method = 4 Then Return If(sp(0) > 0, 4S, -1S)
+        Return If(card, 0S, -1S)
+    End Function
+
+    ''' <summary>
+    ''' Puts cnt points of the canopy outline of the spreads sp (compass order) into
+    ''' preview_plot_array as fill_outline does, by the canopy method: 0 through N, S, E, W as
+    ''' get_xy_dub draws it, 1 the same through NE, SE, SW, NW turned by 45 degrees, 2 the two
+    ''' blended so that it passes through all eight, 4 a circle of the north spread.
+    ''' </summary>
+    Private Sub fill_canopy(ByVal cnt As Short, ByVal sp() As Double)
+        Dim m As Short = canopy_m(sp)
+        Dim i As Short
+        Dim k, x As Double
+        ' Without force a spread not given is the mean of its neighbours.
+        For i = 0 To 7
+            If plot_can_method = 3 And m = 2 And sp(i) = 0 Then sp(i) = (sp((i + 7) Mod 8) + sp((i + 1) Mod 8)) / 2
+        Next
+        If m = 4 Then fill_outline(cnt, sp(0), sp(0), sp(0), sp(0)) Else fill_outline(cnt, sp(0), sp(4), sp(2), sp(6))
+        If m <> 1 And m <> 2 Then Exit Sub
+        For i = 0 To cnt - 1
+            get_xy_dub((i * 360 / cnt + 315) Mod 360, sp(1), sp(5), sp(3), sp(7))
+            x = (pixel_x + pixel_y) * Math.Sqrt(0.5)
+            pixel_y = (pixel_y - pixel_x) * Math.Sqrt(0.5)
+            k = If(m = 1, 1, Math.Sin(i * 720 / cnt * one_degree) ^ 2)
+            preview_plot_array(i, 0) = preview_plot_array(i, 0) * (1 - k) + x * k
+            preview_plot_array(i, 1) = preview_plot_array(i, 1) * (1 - k) + pixel_y * k
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A canopy line of the spreads sp at cx, cy as the canopy settings ask: a spline or a
+    ''' polyline of width wid, plain, broken with insets (update_array 1) or with inset marks
+    ''' (update_array 2), which take a point every degree.
+    ''' </summary>
+    Private Sub p_canopy(ByVal cx As Double, ByVal cy As Double, ByVal sp() As Double, ByVal wid As Double)
+        Dim i As Short
+        fill_canopy(If(plot_can_line = 0, 360 \ plot_can_points, 360S), sp)
+        If plot_can_line <> 0 Then update_array(0, 0, plot_can_line, 0)
+        p_outline(cx, cy, plot_can_entity = 0, wid)
+        If plot_can_line <> 2 Or plot_error_type <> 0 Then Exit Sub
+        If target_mode = 1 Then
+            draw_automation_insets(cx, cy, cur_lay, cur_layc, cur_layct)
+            Exit Sub
+        End If
+        For i = 0 To 33 Step 3
+            If inset_plot(i + 1, 0) = 0 And inset_plot(i + 1, 1) = 0 Then Continue For
+            p_line(cx + inset_plot(i + 1, 0), cy + inset_plot(i + 1, 1), cx + inset_plot(i, 0), cy + inset_plot(i, 1))
+            p_line(cx + inset_plot(i + 1, 0), cy + inset_plot(i + 1, 1), cx + inset_plot(i + 2, 0), cy + inset_plot(i + 2, 1))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The canopy hatch: a closed polyline through the canopy outline of sp, hatched.
+    ''' </summary>
+    Private Sub p_hatch(ByVal cx As Double, ByVal cy As Double, ByVal sp() As Double)
+        fill_canopy(360 \ plot_can_points, sp)
+        If target_mode = 1 Then
+            draw_poly_hatch_array(cx, cy, 0)
+            p_done()
+            Exit Sub
+        End If
+        p_outline(cx, cy, False, 0)
+        sw_scr.Write("-hatch" & nl & "p" & nl & "ANSI31" & nl & "1" & nl & "0" & nl & "s" & nl & "l" & nl & nl & nl)
+    End Sub
+
+    ''' <summary>
+    ''' A shade segment of radius h from the stem at x, y, from east round by north to north-west
+    ''' (an arc of 135 degrees), as a closed polyline of width wid.
+    ''' </summary>
+    Private Sub p_shade(ByVal x As Double, ByVal y As Double, ByVal h As Double, ByVal wid As Double)
+        Dim d As Double = h * Math.Sqrt(0.5)
+        If target_mode = 1 Then
+            draw_shadoww(x, y, x + h, y, x - d, y + d, wid, 0)
+            p_done()
+            Exit Sub
+        End If
+        sw_scr.Write("pline" & nl & scr_pt(x, y) & "W" & nl & wid & nl & wid & nl & scr_pt(x + h, y) & "a" & nl & "s" & nl & scr_pt(x, y + h) & scr_pt(x - d, y + d) & "l" & nl & "c" & nl)
+    End Sub
+
+    ''' <summary>
+    ''' Category symbol sym (an index of catsym: circle, double circle, filled circle, then
+    ''' triangle, double triangle, square, double square, rectangle and double rectangle, each
+    ''' plain, on white or filled) of the sizes the settings give, centred on cx, cy, when
+    ''' pref_cati asks for it, and its plain outline on the category circle layer when pref_ring
+    ''' asks for it; lw is the outline width.
+    ''' </summary>
+    Private Sub p_symbol(ByVal sym As Short, ByVal st As Short, ByVal cx As Double, ByVal cy As Double, ByVal lw As Double)
+        Dim k As Short = sym \ 4
+        Dim v As Short = sym Mod 4
+        Dim s As Double
+        If sym < 0 Or sym > 26 Or v = 3 Then Exit Sub
+        s = {pref_sym_outersize(st), pref_sym_tri_outersize, pref_sym_tri_outersize, pref_sym_squ_outersize, pref_sym_squ_outersize, pref_sym_rect_outersize, pref_sym_rect_outersize}(k) / plot_unit
+        If pref_cati Then
+            If v = 1 And k > 0 AndAlso p_lay(lay_cat_donut, 7, layct_cat_donut) Then p_shape(k, cx, cy, s, 0, True)
+            If p_lay(lay_cat_donut, layc_cat_donut, layct_cat_donut) Then
+                p_shape(k, cx, cy, s, lw, v = 2)
+                If k Mod 2 = 0 And (k > 0 Or v = 1) Then p_shape(k, cx, cy, s + 2 * pref_sym_dub_outersize / plot_unit, lw, False)
+            End If
+        End If
+        If pref_ring AndAlso p_lay(lay_cat_circle, layc_cat_circle, layct_cat_circle) Then p_shape(k, cx, cy, s, lw, False)
+    End Sub
+
+    ''' <summary>
+    ''' A circle (k 0, s the diameter), equilateral triangle (k 1, 2; s the side), square (k 3, 4)
+    ''' or rectangle twice as wide as high (k 5, 6; s the width) centred on cx, cy: an outline of
+    ''' width wid, or filled by a polyline as wide as half the shape.
+    ''' </summary>
+    Private Sub p_shape(ByVal k As Short, ByVal cx As Double, ByVal cy As Double, ByVal s As Double, ByVal wid As Double, ByVal fill As Boolean)
+        Dim h As Double = If(k < 3, s * Math.Sqrt(3) / 2, If(k < 5, s, s / 2))
+        If k = 0 Then
+            If fill Then p_donut(cx, cy, s / 2, 0) Else p_ring(cx, cy, s / 2, wid)
+        ElseIf k < 3 Then
+            If fill Then p_poly(True, cx - s / 4, cy - h / 6, s / 2, h / 2, h / 3) Else p_poly(True, cx - s / 2, cy - h / 3, s, h, wid)
+        Else
+            If fill Then p_poly(False, cx - s / 2 + h / 4, cy - h / 4, s - h / 2, h / 2, h / 2) Else p_poly(False, cx - s / 2, cy - h / 2, s, h, wid)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A closed polyline of width wid: the triangle of draw_tri or the rectangle of draw_recta with
+    ''' corner x, y, width w and height h.
+    ''' </summary>
+    Private Sub p_poly(ByVal tri As Boolean, ByVal x As Double, ByVal y As Double, ByVal w As Double, ByVal h As Double, ByVal wid As Double)
+        Dim px() As Double = If(tri, {0, w, w / 2}, {0, w, w, 0})
+        Dim py() As Double = If(tri, {0, 0, h}, {0, 0, h, h})
+        Dim i As Short
+        If target_mode = 1 Then
+            If tri Then draw_tri(x, y, w, h, wid) Else draw_recta(x, y, w, h, wid)
+            p_done()
+            Exit Sub
+        End If
+        fill_outline(0, 0, 0, 0, 0)
+        For i = 0 To px.Length - 1
+            preview_plot_array(i, 0) = px(i)
+            preview_plot_array(i, 1) = py(i)
+        Next
+        p_outline(x, y, False, wid)
+    End Sub
+
+    ''' <summary>
+    ''' A circle of radius r, as a ring of width wid when wid is not 0.
+    ''' </summary>
+    Private Sub p_ring(ByVal x As Double, ByVal y As Double, ByVal r As Double, ByVal wid As Double)
+        If wid > 0 Then p_donut(x, y, r + wid / 2, r - wid / 2) Else p_circle(x, y, r)
+    End Sub
+
+    ''' <summary>
+    ''' A one-segment polyline of width wid.
+    ''' </summary>
+    Private Sub p_wline(ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double, ByVal wid As Double)
+        If target_mode = 0 Then
+            sw_scr.Write("pline" & nl & scr_pt(x1, y1) & "W" & nl & wid & nl & wid & nl & scr_pt(x2, y2) & nl)
+        Else
+            draw_polyline(x1, y1, x2, y2, wid, wid, 0)
+            p_done()
+        End If
     End Sub
 
 End Module

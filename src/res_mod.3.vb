@@ -72,7 +72,7 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' The inset lines are measured from picked_x and picked_y.
+    ''' The inset lines are measured from sl_x and sl_y.
     ''' </summary>
     Friend Sub draw_automation_insets(ByVal sl_x As Double, ByVal sl_y As Double, ByVal v_lay As String, ByVal v_layc As Short, ByVal v_layct As Short)
 
@@ -92,7 +92,7 @@ L0:
                 Then
 
 
-                draw_line(picked_x + inset_plot(dec + 1, 0), picked_y + inset_plot(dec + 1, 1), picked_x + inset_plot(dec, 0), picked_y + inset_plot(dec, 1))
+                draw_line(sl_x + inset_plot(dec + 1, 0), sl_y + inset_plot(dec + 1, 1), sl_x + inset_plot(dec, 0), sl_y + inset_plot(dec, 1))
 
                 ' The first failure ends the whole loop and leaves plot_error_type non-zero for
                 ' the caller.
@@ -106,7 +106,7 @@ L0:
                     GoTo 1
                 End If
 
-                draw_line(picked_x + inset_plot(dec + 1, 0), picked_y + inset_plot(dec + 1, 1), picked_x + inset_plot(dec + 2, 0), picked_y + inset_plot(dec + 2, 1))
+                draw_line(sl_x + inset_plot(dec + 1, 0), sl_y + inset_plot(dec + 1, 1), sl_x + inset_plot(dec + 2, 0), sl_y + inset_plot(dec + 2, 1))
 
                 If plot_error_type <> 0 Then
                     GoTo 1
@@ -125,44 +125,35 @@ L0:
                                                 ByVal sl_y As Double, _
                                                 ByVal offset As Short) As Byte
 
-        Dim ourDir(1109) As Double
         Dim ourHatch As Object
         Dim ourPLine As Object
         Dim patternName As String = "ANSI31"
         Dim associativity As Long = 0
         Dim patternType As Boolean = True
 
+        ' The boundary is the closed polyline through preview_plot_array from row offset, put on
+        ' the plot's current layer; anObj is then the hatch.
+        draw_poly_array(sl_x, sl_y, offset, 0, 0)
+        p_done()
+        If plot_error_type <> 0 Then Return 0
+        ourPLine = anObj
+        plot_error_item = "Draw Automation Hatch"
+        plot_error_type = 2 ' action.
+        On Error GoTo L0
+
         ourHatch = mospace.AddHatch(associativity, patternName, patternType)
 
         Dim objArray1(0) As Object
 
-        ReDim ourDir(2)
-
-        ourDir(0) = sl_x
-        ourDir(1) = sl_y
-        ourDir(2) = 0
-
-        Dim rag As Double = 1
-
-        MsgBox("h")
-
-        objArray1 = mospace.AddCircle(ourDir, rag)
-
-        MsgBox("wh")
-
-        ourPLine = mospace.AddCircle(ourDir, rag)
-
-
-        MsgBox("hi")
+        objArray1(0) = ourPLine
 
         ourHatch.AppendOuterLoop(objArray1)
 
-        MsgBox("hia")
-
         ourHatch.Evaluate()
 
-        MsgBox("hiav")
-
+        anObj = ourHatch
+        plot_error_type = 0
+L0:
     End Function
 
     ''' <summary>

@@ -118,6 +118,10 @@ Public Class cad_space
         Return add("spline", "points " & cad_host.nums(pts) & " tangents " & cad_host.nums(t1) & " " & cad_host.nums(t2))
     End Function
 
+    Public Function AddHatch(ByVal type As Integer, ByVal pattern As String, ByVal assoc As Boolean) As cad_item
+        Return add("hatch", "pattern " & pattern)
+    End Function
+
     Public Function AddText(ByVal s As String, ByVal at As Double(), ByVal height As Double) As cad_item
         Return add("text", "at " & cad_host.nums(at) & " height " & cad_host.nums({height}) & " text " & s)
     End Function
@@ -150,6 +154,8 @@ Public Class cad_item
     Private shut As Boolean
     Friend ReadOnly widths As New List(Of String)
     Friend ReadOnly bulges As New List(Of String)
+    Private ReadOnly outer As New List(Of String)
+    Private evaluated As Boolean
 
     Friend Sub New(ByVal h As cad_host, ByVal k As String, ByVal d As String)
         host = h
@@ -218,6 +224,19 @@ Public Class cad_item
     Public Sub Update()
     End Sub
 
+    ''' <summary>Keeps the kinds of the loop's entities; Evaluate marks the hatch done.</summary>
+    Public Sub AppendOuterLoop(ByVal loop_ents As Object())
+        For Each o As cad_item In loop_ents
+            outer.Add(o.kind.Split(" "c)(0))
+        Next
+        host.save()
+    End Sub
+
+    Public Sub Evaluate()
+        evaluated = True
+        host.save()
+    End Sub
+
     Friend Function line() As String
         Dim s As String = kind & " layer " & lay & " color " & col & " " & data
         If lt <> "" Then s &= " linetype " & lt
@@ -225,6 +244,8 @@ Public Class cad_item
         If shut Then s &= " closed"
         If widths.Count > 0 Then s &= " widths " & String.Join(" ", widths)
         If bulges.Count > 0 Then s &= " bulges " & String.Join(" ", bulges)
+        If outer.Count > 0 Then s &= " loop " & String.Join(" ", outer)
+        If evaluated Then s &= " evaluated"
         Return s
     End Function
 End Class

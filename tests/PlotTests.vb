@@ -2,10 +2,10 @@ Imports nornelio
 
 Public Class PlotTests
     ''' <summary>
-    ''' A tree row: category A1, spreads N 2, S 3, E 4, W 5, RPA radius 6; flags "P" plot, "D"
-    ''' disabled.
+    ''' A tree row: category A1, height 10, spreads N 2, S 3, E 4, W 5, RPA radius 6; flags "P"
+    ''' plot, "D" disabled; more sets other fields ("7=U 46=E": field 7 U, field 46 E).
     ''' </summary>
-    Private Function tree_row(ByVal tag As String, ByVal flags As String, ByVal x As String, ByVal y As String) As String
+    Private Function tree_row(ByVal tag As String, ByVal flags As String, ByVal x As String, ByVal y As String, Optional ByVal more As String = "") As String
         Dim h As String = " #T" & New String("#"c, line_header_len - 3)
         Dim f(line_field_len - 1) As String
         If flags.Contains("D") Then Mid(h, 20, 1) = "D"
@@ -14,6 +14,9 @@ Public Class PlotTests
         f(0) = tag : f(1) = "Oak" : f(7) = "A1"
         f(5) = "10" : f(8) = "2" : f(9) = "3" : f(10) = "4" : f(11) = "5" : f(16) = "6"
         f(22) = x : f(23) = y
+        For Each kv As String In more.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+            f(CInt(kv.Split("="c)(0))) = kv.Split("="c)(1)
+        Next
         Return h & String.Join("~", f) & "~"
     End Function
 
@@ -149,7 +152,7 @@ Public Class PlotTests
                 Assert.Contains("-layer", File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_layer_ae.scr")))
                 dframe.plot_but.PerformClick()
                 Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
-                Assert.Contains("spline" & nl & "@0,2" & nl, scr)
+                Assert.Contains("pline" & nl & "@0,0" & nl & "W" & nl & "0" & nl & "0" & nl & "@10,0" & nl, scr)
                 File.WriteAllText(settings("arborcad_ae_log/acad.log"), "Command: id Specify point:  X = 30.0000     Y = 40.0000     Z = 0.0000" & nl)
                 Dim t As Date = Now.AddSeconds(5)
                 Do While get_main_poz(Rows()(0), 22) = "" And Now < t
@@ -173,6 +176,64 @@ Public Class PlotTests
                 dframe.plot_but.PerformClick()
                 Assert.Single(drawn(host), Function(l) l.Contains("centre 30,40,0 radius 6 "))
                 Assert.Equal("30", get_main_poz(Rows()(0), 22))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_by_scripts_draws_symbols_fsb_line_shade_20_percent_circle_and_hatch_as_the_settings_ask()
+        Dim f As Form1 = start_on(False, tree_row("1", "P", "100", "200", "46=E"))
+        Run(Sub()
+                pref_rrr = True : pref_pd20 = True : pref_hatch = True
+                f.plot_am.PerformClick()
+                Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
+                Assert.Contains("donut" & nl & "0" & nl & "0.9" & nl & "100,200" & nl, scr)
+                Assert.Contains(s1_layer & "_A" & nl & nl & "-color" & nl & "bylayer" & nl & "donut" & nl & "1.95" & nl & "2.05" & nl & "100,200" & nl, scr)
+                Assert.Contains(fsb_layer & "_A" & nl & nl & "-color" & nl & "bylayer" & nl & "pline" & nl & "100,200" & nl & "W" & nl & "0" & nl & "0" & nl & "104,200" & nl, scr)
+                Assert.Contains("pline" & nl & "100,200" & nl & "W" & nl & "0" & nl & "0" & nl & "110,200" & nl & "a" & nl & "s" & nl & "100,210" & nl, scr)
+                Assert.Contains("circle" & nl & "100,200" & nl & "1.2" & nl, scr)
+                Assert.Contains("c" & nl & "-hatch" & nl & "p" & nl & "ANSI31", scr)
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_by_automation_draws_symbols_fsb_line_shade_and_hatch_on_their_layers()
+        Dim f As Form1 = start_on(True, tree_row("1", "P", "100", "200", "46=E"), tree_row("2", "P", "150", "250", "7=U"))
+        Run(Sub()
+                Dim host As cad_host = CType(CreateObject("AutoCAD.Application"), cad_host)
+                pref_rrr = True : pref_hatch = True
+                pref_cat_symb(0) = 10
+                f.plot_am.PerformClick()
+                Dim d() As String = drawn(host)
+                Assert.Equal(2, d.Count(Function(l) l.StartsWith("lwpolyline model layer " & ac_layer & " ") And l.Contains(" closed widths 0:")))
+                Assert.Single(d, Function(l) l.StartsWith("lwpolyline model layer " & s1_layer & "_A ") And l.Contains("bulges 0:-1 1:-1"))
+                Assert.Equal(2, d.Count(Function(l) l.StartsWith("lwpolyline model layer " & s2_layer & "_U ")))
+                Assert.Single(d, Function(l) l.StartsWith("lwpolyline model layer " & fsb_layer & "_A ") And l.Contains("points 100,200,104,200 "))
+                Assert.Single(d, Function(l) l.StartsWith("lwpolyline model layer " & sss_layer & "_A ") And l.Contains("points 100,200,110,200,") And l.Contains("bulges 1:0.668"))
+                Assert.Single(d, Function(l) l.StartsWith("hatch model layer " & cah_layer & "_A ") And l.EndsWith("pattern ANSI31 loop lwpolyline evaluated"))
+                Assert.Equal(2, d.Count(Function(l) l.StartsWith("lwpolyline model layer " & cah_layer)))
+                Assert.Equal(0, CInt(plot_error_type))
+                Assert.Empty(Shown)
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_canopy_methods_take_the_eight_spreads_and_insets_add_their_marks()
+        Dim f As Form1 = start_on(True, tree_row("1", "P", "100", "200", "12=3"), tree_row("2", "P", "150", "250"))
+        Run(Sub()
+                Dim host As cad_host = CType(CreateObject("AutoCAD.Application"), cad_host)
+                plot_can_method = 2 : plot_can_line = 2
+                f.plot_am.PerformClick()
+                Dim d() As String = drawn(host)
+                Dim p() As Double = Array.ConvertAll(d.First(Function(l) l.StartsWith("spline")).Split(" "c)(7).Split(","c), Function(v) Double.Parse(v, Globalization.CultureInfo.InvariantCulture))
+                Assert.Contains(Enumerable.Range(0, p.Length \ 3), Function(i) Math.Abs(p(3 * i) - 100 - 3 * Math.Sqrt(0.5)) < 0.001 And Math.Abs(p(3 * i + 1) - 200 - 3 * Math.Sqrt(0.5)) < 0.001)
+                Assert.Equal(48, d.Count(Function(l) l.StartsWith("line model layer " & can_layer)))
+                host.ents.Clear()
+                plot_can_method = 1 : plot_can_line = 0
+                f.plot_am.PerformClick()
+                Assert.Contains(" points 101.5,201.5,0,", Assert.Single(drawn(host), Function(l) l.StartsWith("spline")))
             End Sub)
         Close(f)
     End Sub
