@@ -54,7 +54,11 @@ Friend Class Form2
     Private Sub zoom_but_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoom_but.Click
         If plot_counta < 1 Then Exit Sub
         slurp(0, get_single_tree(true_plot_array(plot_counta - 1)), plot_counta)
-        If total_x > 0 And total_y > 0 Then zop(0, xyz_array(0, 0), xyz_array(1, 0)) Else zop(0, 0, 0)
+        If total_x > 0 And total_y > 0 Then
+            zop(0, xyz_array(0, 0), xyz_array(1, 0))
+        ElseIf target_mode = 0 Then
+            send_empty_xy_script()
+        End If
     End Sub
 
     ''' <summary>
