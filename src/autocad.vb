@@ -203,8 +203,8 @@ Friend Sub find_acads()
                     Do While pol <> ""
                         q = 48
                         ' Dir with the Directory attribute also returns plain files, so only
-                        ' entries whose attributes include Directory are queued.
-                        If (GetAttr(sooz & pol) And FileAttribute.Directory) = FileAttribute.Directory Then
+                        ' folders are queued (see scan_dir).
+                        If scan_dir(sooz & pol) Then
                             q = 49
                             If pol <> "." And pol <> ".." Then
                                 q = 50
@@ -237,6 +237,18 @@ finali:
         MsgBox("Scan aborted due to file error; possibly related to scanning an empty CD, DVD or other drive." & nl & nl & "Check that all 'checked' drives are in use.", MsgBoxStyle.Critical, "Error in AutoCAD Scan")
         Exit Sub
 End Sub
+''' <summary>
+''' True for a folder the scan may enter: a directory that is not a link (ReparsePoint), which
+''' could lead back up the tree so the scan never ends. An entry whose attributes cannot be read
+''' is passed over rather than ending the scan.
+''' </summary>
+Private Function scan_dir(ByVal p As String) As Boolean
+        Try
+            Return (IO.File.GetAttributes(p) And (IO.FileAttributes.Directory Or IO.FileAttributes.ReparsePoint)) = IO.FileAttributes.Directory
+        Catch
+            Return False
+        End Try
+End Function
 ''' <summary>
 ''' Returns the last folder name of a path that ends with a backslash, without that backslash. For
 ''' example, C:\Prog\AutoCAD 2010\ gives "AutoCAD 2010". A path with only a root backslash gives "".
