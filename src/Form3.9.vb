@@ -736,6 +736,10 @@ Partial Class Form3
         snippet("dsp_type")
     End Sub
 
+    Private Sub Button53_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button53.Click
+        snippet("text_cfl")
+    End Sub
+
     Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         snippet("Pref_14")
     End Sub

@@ -229,6 +229,10 @@ Module res_text
             temp &= "If you wish to use small headings with each line (such as Cat: A2) then select the small check box. The headings which are defined on the TEXT options page will now be displayed infront of each line. "
         End If
 
+        If qa = "text_cfl" Then
+            temp &= "Select this setting if you wish the first text line to be centred on the tree centre. The other lines are placed at the text offset as usual."
+        End If
+
         If qa = "acad_1" Then
             temp &= "ArborCAD needs to know the location of your AutoCAD program and its type so use these controls to scan for your program(s)." & nl
             temp &= nl

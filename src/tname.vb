@@ -125,4 +125,8 @@ Public Class tname
 
     End Sub
 
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        snippet("nf_name")
+    End Sub
+
 End Class
