@@ -26,12 +26,13 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' The chosen installation is made current (its menu and icons installed) when the dialog
-    ''' closes with one listed.
+    ''' A newly chosen or newly found installation is made current (its menu and icons installed)
+    ''' when the dialog closes; one left as it was keeps what the dialog did to it (a removal).
     ''' </summary>
     Private Sub AutoCADSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoCADSetupToolStripMenuItem.Click
+        tp = acad_total & acad_path_array(0, acad_current)
         azet.ShowDialog()
-        If acad_total > 0 Then set_current_acad()
+        If acad_total > 0 And tp <> acad_total & acad_path_array(0, acad_current) Then set_current_acad()
         load_gear()
         update_menu()
         save_prefs()
@@ -49,7 +50,7 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' Opens the Program Settings on a page (2 = the analysis values, 5 = the names) and, when
-    ''' they are accepted, brings the screen and the settings file up to date.
+    ''' they are accepted, brings the screen and the settings file up to date. flag is not used.
     ''' </summary>
     Private Sub proset(ByVal page As Byte, ByVal flag As Boolean)
         main_prefs.set_prefs_dsp()

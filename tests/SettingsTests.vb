@@ -205,6 +205,8 @@ Public Class SettingsTests
                 Assert.True(f.menu_plot_auto.Enabled)
             End Sub)
         Close(f)
+        ' Later scans of the whole file system should not find it.
+        File.Delete(root & "/AutoCAD 2010/acad.exe")
     End Sub
 
     <Fact>
