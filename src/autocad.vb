@@ -666,13 +666,13 @@ Friend Sub remove_installation()
         kilo(acad_path_array(3, acad_current))
 End Sub
 ''' <summary>
-''' Takes the version from the last folder of a path ending in a backslash; the path must contain an
-''' earlier backslash. It scans left to right, so the first year found wins. For example,
-''' ...\AutoCAD 2010\ gives "2010" and ...\R14\ gives "R14". Years not listed, and folders with
-''' neither a year nor "14", give "Unknown".
+''' Takes the version from the last folder of a path ending in a backslash, or from the whole path
+''' when it has no earlier backslash (a folder found on the drive "/"). It scans left to right, so
+''' the first year found wins. For example, ...\AutoCAD 2010\ gives "2010" and ...\R14\ gives "R14".
+''' Years not listed, and folders with neither a year nor "14", give "Unknown".
 ''' </summary>
 Friend Function get_version_nam(ByVal poop As String) As String
-        Dim moook, fromer As Short
+        Dim moook As Short, fromer As Short = 1
         For moook = 1 To Len(poop) - 1
             If Mid(poop, moook, 1) = "\" Then
                 fromer = moook + 1

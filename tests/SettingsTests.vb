@@ -199,6 +199,8 @@ Public Class SettingsTests
                 f.AutoCADSetupToolStripMenuItem.PerformClick()
                 Assert.Equal(1, CInt(acad_total))
                 Assert.Equal("2010", acad_path_array(2, 0))
+                ' A folder found straight on the drive "/" has no earlier backslash.
+                Assert.Equal("2010", get_version_nam("/AutoCAD 2010\"))
                 Assert.Single(Shown, Function(s) s.StartsWith("Detected the following AutoCAD program"))
                 ' Made current: its toolbar menu is written.
                 Assert.True(File.Exists(get_ot(0, 0).Replace("\", "/")))
