@@ -614,7 +614,7 @@ Partial Friend Class Form1
     ''' Name manager.
     ''' </summary>
     Private Sub Button14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Click
-        My.Forms.main_prefs.ShowDialog()
+        proset(5, False)
         My.Forms.main_prefs.load_names(0)
         chk_edit_err()
     End Sub
