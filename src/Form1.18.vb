@@ -1,4 +1,3 @@
-Imports System.IO
 Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports nornelio
-
 Public Class EditTests
     ''' <summary>
     ''' The demo file loaded, row r the cursor row and the tool window opened on the Edit tab.

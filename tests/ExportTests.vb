@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports nornelio
-
 Public Class ExportTests
     ''' <summary>
     ''' Answers the next showing of file dialog d: the file name path, or Cancel when path is "".

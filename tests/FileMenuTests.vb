@@ -1,5 +1,3 @@
-Imports nornelio
-
 Public Class FileMenuTests
     Private Shared Function Tags() As String()
         Return Rows().Select(Function(r) get_main_poz(r, 0)).ToArray()

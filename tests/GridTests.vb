@@ -1,5 +1,3 @@
-Imports nornelio
-
 Public Class GridTests
     Private Function Demo() As Form1
         Dim f As Form1 = Start()

@@ -1,7 +1,3 @@
-Imports System.Threading
-Imports System.Reflection
-Imports nornelio
-
 ''' <summary>
 ''' Runs the program's forms on one thread of their own, as the program does, and answers the
 ''' message boxes a run shows: with the answers a test queued, else with Yes or OK.

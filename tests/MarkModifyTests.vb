@@ -1,5 +1,3 @@
-Imports nornelio
-
 ''' <summary>
 ''' The Marking and Modify tabs on five demo rows: 1 and 5 at X/Y 10,20; 2 disabled at 10,20;
 ''' 3 a stump with a bad diameter (error 40) and no X/Y; 4 with two X/Y positions; 5 named "Zzz"

@@ -1,5 +1,3 @@
-Imports nornelio
-
 Public Class PlotTests
     ''' <summary>
     ''' A tree row: category A1, height 10, spreads N 2, S 3, E 4, W 5, RPA radius 6; flags "P"

@@ -1,7 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-Imports nornelio
-
 Public Class SettingsTests
 
     ''' <summary>

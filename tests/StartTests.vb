@@ -1,5 +1,3 @@
-Imports nornelio
-
 Public Class StartTests
     <Fact>
     Public Sub Start_writes_names_and_demo_and_loading_the_demo_fills_the_grid()
