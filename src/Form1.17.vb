@@ -129,9 +129,7 @@ Partial Friend Class Form1
     ''' </summary>
     Private Sub sement(ByVal tabidx As Byte)
         main_cont = 1
-        avoid = True
-        tcc.SelectedIndex = tabidx
-        avoid = False
+        sel_tab(tabidx)
         tcc_SelectedIndexChanged(tcc, EventArgs.Empty)
     End Sub
 
@@ -162,9 +160,7 @@ Partial Friend Class Form1
             Case ana_taby
                 act_ana()
             Case close_taby
-                avoid = True
-                tcc.SelectedIndex = details_taby
-                avoid = False
+                sel_tab(details_taby)
                 main_cont = 0
         End Select
         dsp_scrn()
@@ -173,9 +169,7 @@ Partial Friend Class Form1
     Private Sub act_details()
         main_cont = 1
         master_1 = 1
-        avoid = True
-        tcc.SelectedIndex = details_taby
-        avoid = False
+        sel_tab(details_taby)
         If master_2 <> 777 And master_2 <> 812 Then
             avoid_tcp = True
             tcc2.SelectedIndex = edit2_taby
@@ -442,20 +436,7 @@ Partial Friend Class Form1
     ''' Inserts a blank row below the cursor row and makes it the edited row.
     ''' </summary>
     Private Sub do_nrb()
-        hold_file(0) = get_blank_tree()
-        If total_trees = 0 Then
-            ' Mode 5 writes hold_file(0) alone, the whole of a list that was empty.
-            send_a_tree(0, 5, 0, "", 1)
-            current_tree = 1
-        Else
-            send_a_tree(current_tree, 2, 0, "", 1)
-            current_tree += 1S
-        End If
-        total_trees += 1S
-        ReDim Preserve text_sel(total_trees)
-        text_sel_buff_size = total_trees
-        changes = True
-        act_edit()
+        ins_row(current_tree, 2)
     End Sub
 
     ''' <summary>

@@ -6,11 +6,11 @@ Partial Friend Class Form1
     ' ****************************************************************************************
 
     Private Sub act_mark()
-        tcc.SelectedIndex = mark_taby
+        sel_tab(mark_taby)
     End Sub
 
     Private Sub act_mod()
-        tcc.SelectedIndex = mod_taby
+        sel_tab(mod_taby)
     End Sub
 
     Private Sub do_mark_count_message()
@@ -45,7 +45,7 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub mod_it_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mod_it.Click, Label86.Click
-
+        ' The tab page and its caption only show; the tab dispatcher acts on the page change.
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click

@@ -5,11 +5,14 @@ Partial Friend Class Form1
     '                  Job Details, Messages, Export and Analysis tabs
     ' ****************************************************************************************
 
+    ''' <summary>
+    ''' Shows a tool tab without running the tab dispatcher.
+    ''' </summary>
     Private Sub sel_tab(ByVal taby As Byte)
-        Dim keep As Boolean = avoid_tcp
-        avoid_tcp = True
+        Dim keep As Boolean = avoid
+        avoid = True
         tcc.SelectedIndex = taby
-        avoid_tcp = keep
+        avoid = keep
     End Sub
 
     Private Sub act_exp()
@@ -347,6 +350,7 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub Label80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label80.Click
+        ' The caption of Button4, which does the job.
     End Sub
 
     ''' <summary>
