@@ -104,8 +104,11 @@ Partial Friend Class Form1
     Private Function chk_renumber_error() As Boolean
 
         ' Copies the renumber settings from the form into the pref_renumber fields, which the
-        ' renumber and sort handlers read after this call. Every path returns False, so callers
-        ' always continue.
+        ' renumber and sort handlers read after this call.
+        If Not chk_number_string_is_legal(renumb_tb.Text, 0) OrElse InStr(renumb_tb.Text, ".") > 0 OrElse Val(renumb_tb.Text) < 1 Or Val(renumb_tb.Text) > 99999 Then
+            MsgBox("Start Value must be a whole number 1-99999.", MsgBoxStyle.Critical, "Error")
+            Return True
+        End If
         pref_renumber_value = CInt(renumb_tb.Text)
         pref_renumber_type = CByte(renum_cbl.SelectedIndex)
         pref_renumber_igdis = igdr_cb.Checked

@@ -173,6 +173,16 @@ Partial Friend Class Form1
         ReDim text_sel(0)
         text_sel_buff_size = 0
         Call clr_highlitez(True)
+        clr_proj()
+    End Sub
+
+    ''' <summary>
+    ''' The job details belong to the tree file: an emptied list, or a file being opened, starts
+    ''' without them.
+    ''' </summary>
+    Private Sub clr_proj()
+        proj_site = "" : proj_job = "" : proj_date = "" : proj_surv = "" : proj_notez = ""
+        If tcc.SelectedIndex = surv_taby Then act_surv()
     End Sub
 
     ''' <summary>
@@ -236,9 +246,11 @@ Partial Friend Class Form1
         sr = New StreamReader(fname)
         If sr.Peek >= 0 Then first = sr.ReadLine
         sr.Close()
+        Dim tree_file As Boolean = Len(first) = Len(file_idd) AndAlso Mid(first, 1, Len(first) - 1) = Mid(file_idd, 1, Len(file_idd) - 1)
+        If tree_file Then clr_proj()
         Dim r As Short = send_a_tree(0, 8, 0, fname, 1)
         ' send_a_tree reports a file of the wrong format itself and leaves the list as it was.
-        If Len(first) <> Len(file_idd) OrElse Mid(first, 1, Len(first) - 1) <> Mid(file_idd, 1, Len(file_idd) - 1) Then Return False
+        If Not tree_file Then Return False
 
         ReDim text_sel(total_trees)
         text_sel_buff_size = total_trees
@@ -254,6 +266,7 @@ Partial Friend Class Form1
         set_ddm_vnamez()
         dsp_dd(0, True)
         If main_cont = 1 And tcc.SelectedIndex = details_taby Then act_edit()
+        If tcc.SelectedIndex = surv_taby Then act_surv()
         dsp_scrn()
         Return True
     End Function
@@ -646,7 +659,8 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' The text of one grid cell: the field of column col, or for the pseudo columns the type
-    ''' letter, the flags set, density or bat roost.
+    ''' letter, the flags set, density or bat roost; with the settings asking for it, the ultimate
+    ''' height or spread in brackets after the height or spread.
     ''' </summary>
     Private Function cell_text(ByVal row As String, ByVal col As Short) As String
         Dim f As Short = div_convert(col)
@@ -672,6 +686,11 @@ Partial Friend Class Form1
         If f = 3 And pref_smd Then
             Dim m As String = get_main_poz(row, 47)
             If m <> "" Then Return m
+        End If
+        ' The ultimate height (field 28) and ultimate spreads (fields 29-36) beside their values.
+        If (f = 5 And show_uhwh_pref) Or (f >= 8 And f <= 15 And show_uhcs_pref) Then
+            Dim u As String = get_main_poz(row, If(f = 5, 28, f + 21))
+            If u <> "" Then Return Trim(get_main_poz(row, f) & " (" & u & ")")
         End If
         Return get_main_poz(row, f)
     End Function

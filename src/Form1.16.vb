@@ -366,13 +366,13 @@ Partial Friend Class Form1
     Private Sub c_dh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c_dh.Click, dsc.Click, ToolStripMenuItem22.Click
         If Not cols_chosen() Then Exit Sub
         disable_columns()
-        dsp_scrn()
+        dsp_scrn_check(True)
     End Sub
 
     Private Sub c_eh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c_eh.Click, esc.Click, ToolStripMenuItem23.Click
         If Not cols_chosen() Then Exit Sub
         enable_hl_columns()
-        dsp_scrn()
+        dsp_scrn_check(True)
     End Sub
 
     Private Sub c_ea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c_ea.Click, eac_men.Click

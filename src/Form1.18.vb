@@ -375,7 +375,7 @@ Partial Friend Class Form1
         sr = New StreamReader(fname)
         Do While sr.Peek >= 0
             Dim v() As String = sr.ReadLine.Split(New Char() {","c, " "c, Chr(9)}, StringSplitOptions.RemoveEmptyEntries)
-            If v.Length < 3 Then Continue Do
+            If v.Length < 3 OrElse Not (chk_negnumber_string_is_legal(v(0)) And chk_negnumber_string_is_legal(v(1)) And chk_negnumber_string_is_legal(v(2))) Then Continue Do
             If dxf_array_xyz.GetUpperBound(1) < dxf_array_count Then ReDim Preserve dxf_array_xyz(2, dxf_array_count + 500)
             For q As Short = 0 To 2
                 dxf_array_xyz(q, dxf_array_count) = Val(v(q)) * f

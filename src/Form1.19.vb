@@ -115,6 +115,14 @@ Partial Friend Class Form1
         fsc_it(exp_lb.SelectedIndex) = CByte(fsc.SelectedIndex)
     End Sub
 
+    ''' <summary>
+    ''' A tick changed by mouse or keyboard is stored at once; the list shows it only after this.
+    ''' </summary>
+    Private Sub elb_cb_ItemCheck(ByVal sender As System.Object, ByVal e As ItemCheckEventArgs) Handles elb_cb.ItemCheck
+        If avoid_elb Or exp_lb.SelectedIndex < 0 Then Exit Sub
+        elb_eek(exp_lb.SelectedIndex, e.Index) = (e.NewValue = CheckState.Checked)
+    End Sub
+
     Private Sub Button37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button37.Click
         snippet("exp_sett")
     End Sub

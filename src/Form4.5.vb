@@ -139,6 +139,7 @@ Partial Friend Class Form4
         feedback = False
         If edit_mode Then
             If Not check_it() Then
+                feedback = True
                 Exit Sub
             End If
             savea_filter()

@@ -709,6 +709,7 @@ Partial Module res_mod
 
             Else
 
+                My.Forms.Form1.set_progress(False, 0, " ", 0)
                 MsgBox("Can not Proceed - Requested File not of correct format or is an old version.", MsgBoxStyle.Critical, "Load/Insert File")
                 sr.Close()
                 stage = 24

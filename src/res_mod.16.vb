@@ -147,7 +147,7 @@ Partial Module res_mod
                         'generate error summary for file output
                         tp = Left$(tp, Len(tp) - 2)
                         tp = tp & "."
-                        Form1.send_a_tmess(tem_l_pos, hold_file(0), tp, 0)
+                        Form1.send_a_tmess(tem_l_pos, hold_file(0), " " & tp, 0)
                     End If
 
                 End If

@@ -7,8 +7,8 @@
 Public Class cad_host
     Friend Shared running As cad_host
     Public ReadOnly ActiveDocument As cad_doc
-    ''' <summary>The point GetPoint answers with, as a user's pick.</summary>
-    Public pick() As Double = {0, 0, 0}
+    ''' <summary>The point GetPoint answers with, as a user's pick; else CAD_HOST_PICK ("x,y").</summary>
+    Public pick() As Double
     Friend ReadOnly layers As New List(Of cad_item)
     Friend ReadOnly styles As New List(Of cad_item)
     Friend ReadOnly ents As New List(Of cad_item)
@@ -135,7 +135,12 @@ Public Class cad_util
     End Sub
 
     Public Function GetPoint(Optional ByVal base As Object = Nothing, Optional ByVal prompt As Object = Nothing) As Object
-        Return host.pick.Clone()
+        Dim p() As Double = host.pick
+        Dim v() As String = (Environment.GetEnvironmentVariable("CAD_HOST_PICK") & ",0,0").Split(","c)
+        If p Is Nothing And v(0) <> "" Then p = {Val(v(0)), Val(v(1)), Val(v(2))}
+        ' With no pick given the user has pressed Esc, and the host's call fails.
+        If p Is Nothing Then Throw New OperationCanceledException("The pick was cancelled.")
+        Return p.Clone()
     End Function
 End Class
 

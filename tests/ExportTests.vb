@@ -192,6 +192,24 @@ Public Class ExportTests
     End Sub
 
     <Fact>
+    Public Sub Job_details_are_the_files_own_New_and_a_file_without_them_show_none()
+        Dim f As Form1 = Start()
+        Run(Sub()
+                proj_site = "Park"
+                main_cont = 1
+                Invoke(f, "act_surv")
+                f.HgjhgJhToolStripMenuItem.PerformClick()
+                Assert.Equal("", proj_site)
+                Assert.Equal("", f.pj_site.Text)
+                proj_job = "J1"
+                Invoke(f, "loagup", CByte(0), DemoFile())
+                Assert.Equal("", proj_job)
+                Assert.False(changes)
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub Key_format_is_one_choice_kept_across_a_restart()
         Dim f As Form1 = Start()
         Run(Sub()

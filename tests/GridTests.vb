@@ -238,6 +238,20 @@ Public Class GridTests
     End Sub
 
     <Fact>
+    Public Sub Height_and_spread_cells_show_the_ultimate_values_when_the_settings_ask()
+        Dim f As Form1 = Demo()
+        Run(Sub()
+                Dim r As String = write_text(write_text(write_text(write_text(Rows()(0), "16", 5), "24", 28), "3", 8), "5", 29)
+                show_uhwh_pref = True
+                Assert.Equal("16 (24)", Invoke(f, "cell_text", r, 8S))
+                Assert.Equal("3", Invoke(f, "cell_text", r, 12S))
+                show_uhcs_pref = True
+                Assert.Equal("3 (5)", Invoke(f, "cell_text", r, 12S))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub Sort_orders_the_rows_by_tag_and_keeps_the_copied_rows()
         Dim f As Form1 = Demo()
         Run(Sub()

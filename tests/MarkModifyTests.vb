@@ -236,16 +236,39 @@ Public Class MarkModifyTests
     End Sub
 
     <Fact>
+    Public Sub Renumber_and_sort_take_a_start_value_of_1_to_99999_only()
+        Dim f As Form1 = Fixture(3)
+        Run(Sub()
+                Dim before() As String = Rows()
+                For Each v As String In {"abc", "1.5", "100000"}
+                    f.renumb_tb.Text = v
+                    f.renumb_but.PerformClick()
+                    f.Button22.PerformClick()
+                Next
+                Assert.Equal(6, Shown.Where(Function(t) t = "Start Value must be a whole number 1-99999.").Count())
+                Assert.Equal(before, Rows())
+                f.renumb_tb.Text = "7"
+                f.renumb_but.PerformClick()
+                Assert.Equal("7", get_main_poz(Rows()(0), 0))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub Missing_z_values_are_filled_from_a_point_file()
         Dim pts As String = Path.GetTempFileName()
         Dim f As Form1 = Fixture(3)
         Run(Sub()
                 Invoke(f, "fill_zz", pts)
                 Assert.Contains("No x, y, z Points found in the File.", Shown)
-                File.WriteAllText(pts, "x,y" & vbLf & "0.01, 0.02, 0.25" & vbLf & "0.03" & vbTab & "0.04 0.5" & vbLf)
+                ' Row 3 at 1,1 is nearer 0,0 than any point: a header line is no point there.
+                Dim r() As String = Rows()
+                r(2) = write_text(write_text(r(2), "1", 22), "1", 23)
+                File.WriteAllLines(napp_path.Replace("\", "/") & "arborcad_file_temp.tmp", r)
+                File.WriteAllText(pts, "x,y" & vbLf & "x,y,z" & vbLf & "0.01, 0.02, 0.25" & vbLf & "0.03" & vbTab & "0.04 0.5" & vbLf)
                 f.CheckBox1.Checked = True
                 Invoke(f, "fill_zz", pts)
-                Assert.Equal({"250", "250", "", "500,500", "250"}, Rows().Select(Function(p) get_main_poz(p, 24)).ToArray())
+                Assert.Equal({"250", "250", "250", "500,500", "250"}, Rows().Select(Function(p) get_main_poz(p, 24)).ToArray())
                 Assert.True(changes)
             End Sub)
         Close(f)

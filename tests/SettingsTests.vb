@@ -63,6 +63,26 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub The_filter_manager_checks_the_edited_filter_at_each_pick_of_another()
+        Dim f As Form1 = Start()
+        Run(Sub()
+                ' The first filter has one strip string only.
+                mfilters(0) = Replace(blank_filter, "[N][][][N]", "[N][X][][N]")
+                mfilters(1) = Replace(blank_filter, "NEW_FILTER", "SECOND")
+                tot_mfilters = 2
+                cur_mfilter = 1
+                WhenShown(Of Form4)(Sub(d)
+                                        d.filly_main.MenuItems(1).PerformClick()
+                                        d.filly_main.MenuItems(1).PerformClick()
+                                        d.Close()
+                                    End Sub)
+                f.FilterManagerToolStripMenuItem.PerformClick()
+                Assert.Equal(2, Shown.Where(Function(t) t.Contains("One of the STRIP strings is empty")).Count())
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub A_plot_setting_changed_in_plot_settings_is_previewed_kept_and_read_at_the_next_start()
         Dim f As Form1 = Start()
         Dim before, after As Integer

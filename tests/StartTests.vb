@@ -68,6 +68,7 @@ Public Class StartTests
                 Assert.False(CBool(Invoke(f, "loagup", CByte(0), other)))
                 Assert.False(CBool(Invoke(f, "loagup", CByte(0), other & ".none")))
                 Assert.Equal(2, Shown.Count)
+                Assert.False(prog_form.Visible)
                 Assert.Equal(20, CInt(total_trees))
                 Assert.Equal(20, Rows().Length)
             End Sub)
