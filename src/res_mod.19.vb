@@ -125,8 +125,8 @@ comm_err:
     ''' Draws one row's items centred on cx, cy as the plot settings ask: for trees and groups the
     ''' shade segments, diameter circle, canopy line and hatch, NSEW axis lines, FSB bearing line,
     ''' ultimate canopy line, the RPA circles and polyline, the category symbol and its outline and
-    ''' the remove/retain symbol, each for the categories chosen for it; then the text lines of
-    ''' every row.
+    ''' the remove/retain symbol, each for the categories chosen for it; then their text lines. The
+    ''' other object types get the symbol and text of their type's settings.
     ''' </summary>
     Private Sub plot_tree(ByVal row As String, ByVal cx As Double, ByVal cy As Double)
         Dim typ As Short = get_type_as_num(Mid(row, 3, 1))
@@ -207,27 +207,41 @@ comm_err:
                     p_ring(cx, cy, r, lw)
                 End If
             End If
+        ElseIf typ >= 2 Then
+            p_object(pref_sym_typa(typ), cx, cy, pref_sym_outersize(typ) / plot_unit, lw)
+            p_obj_text(row, typ, cx + pref_txt_offset(typ) / plot_unit, cy + pref_txt_offset(typ) / plot_unit, pref_stxt_height(typ) / plot_unit, False)
         End If
-        If pref_text Then p_text_lines(row, cx, cy, Math.Max(typ, 0S))
+        If pref_text And typ < 2 Then p_text_lines(row, cx, cy, Math.Max(typ, 0S))
     End Sub
 
     ''' <summary>
-    ''' A row of boundary style with several X/Y points: one closed polyline through them, and the
-    ''' text lines at the first point.
+    ''' A row of boundary style with several X/Y points: one closed polyline through them (of the
+    ''' type's boundary width when its settings use it), and the text lines at the first point; an
+    ''' object type's text at the first point or (pref_btext_type 1, as sgt_pos lists it) about
+    ''' the middle of the points.
     ''' </summary>
     Private Sub plot_boundary(ByVal row As String)
         Dim i As Short
+        Dim n As Short = Math.Min(Math.Min(total_x, total_y), 360S)
         Dim typ As Short = Math.Max(get_type_as_num(Mid(row, 3, 1)), 0S)
+        Dim mx As Double = xyz_array(0, 0)
+        Dim my As Double = xyz_array(1, 0)
         load_layer_deff(If(typ >= 2, 98 + typ, get_catty(get_main_poz(row, 7))))
         If pref_bl AndAlso p_lay(lay_boundary_line, layc_boundry_line, layct_boundary_line) Then
             fill_outline(0, 0, 0, 0, 0)
-            For i = 0 To Math.Min(Math.Min(total_x, total_y), 360S) - 1
+            For i = 0 To n - 1
                 preview_plot_array(i, 0) = xyz_array(0, i) - xyz_array(0, 0)
                 preview_plot_array(i, 1) = xyz_array(1, i) - xyz_array(1, 0)
             Next
-            p_outline(xyz_array(0, 0), xyz_array(1, 0), False, pref_boundry_wid(typ) / plot_unit)
+            p_outline(xyz_array(0, 0), xyz_array(1, 0), False, If(pref_use_gpoly(typ), pref_boundry_wid(typ) / plot_unit, 0))
         End If
-        If pref_text Then p_text_lines(row, xyz_array(0, 0), xyz_array(1, 0), typ)
+        If pref_text And typ < 2 Then p_text_lines(row, xyz_array(0, 0), xyz_array(1, 0), typ)
+        If typ < 2 Then Exit Sub
+        If pref_btext_type(typ) = 1 Then
+            mx = (Enumerable.Range(0, n).Min(Function(j) xyz_array(0, j)) + Enumerable.Range(0, n).Max(Function(j) xyz_array(0, j))) / 2
+            my = (Enumerable.Range(0, n).Min(Function(j) xyz_array(1, j)) + Enumerable.Range(0, n).Max(Function(j) xyz_array(1, j))) / 2
+        End If
+        p_obj_text(row, typ, mx, my, pref_mtxt_height(typ) / plot_unit, pref_btext_type(typ) = 1)
     End Sub
 
     ''' <summary>
@@ -262,10 +276,8 @@ comm_err:
         Dim fld() As Short = {-1, 0, 1, 7, 3, 5, 2, 16, 17, 6, 19, 28, 18, 27, 45}
         Dim h As Double = pref_stxt_height(st) / plot_unit
         Dim off As Double = pref_txt_offset(st) / plot_unit
-        Dim sty As String = ""
         Dim i, c As Short
         Dim t As String
-        If plot_to_tstyle Then sty = text_style_name
         cy = cy + off
         For i = 0 To 9
             c = text_plat_order(i, 0)
@@ -274,16 +286,40 @@ comm_err:
             If c = 13 Then t = get_fabba(t)
             If c = 14 Then t = Trim(t & " " & get_main_poz(row, 46))
             If t = "" OrElse Not p_lay(lay_line1_text, layc_line1_text, layct_line1_text) Then Continue For
-            If target_mode = 0 Then
-                sw_scr.Write("text" & nl)
-                If sty <> "" Then sw_scr.Write("s" & nl & sty & nl)
-                sw_scr.Write(scr_pt(cx + off, cy) & h & nl & "0" & nl & t & nl)
-            Else
-                dsp_text_line(cx + off, cy, h, t, sty)
-                p_done()
-            End If
+            p_text(cx + off, cy, h, t)
             cy = cy - h * 1.5
         Next
+    End Sub
+
+    ''' <summary>
+    ''' An object type's text as pref_text_type asks (1 the tag, 2 the type's name, 3 both) from
+    ''' x, y downwards in height h; with cen each line is centred on x, y as far as a width of one
+    ''' height a character allows.
+    ''' </summary>
+    Private Sub p_obj_text(ByVal row As String, ByVal typ As Short, ByVal x As Double, ByVal y As Double, ByVal h As Double, ByVal cen As Boolean)
+        Dim t() As String = {If(pref_dsptextwithtaga(typ), Mid(row, 3, 1), "") & get_main_poz(row, 0), typ_text_list(0, typ)}
+        Dim i As Short
+        For i = 0 To 1
+            If (pref_text_type(typ) And (i + 1)) = 0 Or t(i) = "" OrElse Not p_lay(lay_line1_text, layc_line1_text, layct_line1_text) Then Continue For
+            p_text(x - If(cen, Len(t(i)) * h / 2, 0), y - If(cen, h / 2, 0), h, t(i))
+            y = y - h * 1.5
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A text line t of height h from x, y, in the text style when plot_to_tstyle asks for it.
+    ''' </summary>
+    Private Sub p_text(ByVal x As Double, ByVal y As Double, ByVal h As Double, ByVal t As String)
+        Dim sty As String = ""
+        If plot_to_tstyle Then sty = text_style_name
+        If target_mode = 0 Then
+            sw_scr.Write("text" & nl)
+            If sty <> "" Then sw_scr.Write("s" & nl & sty & nl)
+            sw_scr.Write(scr_pt(x, y) & h & nl & "0" & nl & t & nl)
+        Else
+            dsp_text_line(x, y, h, t, sty)
+            p_done()
+        End If
     End Sub
 
     ''' <summary>
@@ -546,6 +582,41 @@ comm_err:
             preview_plot_array(i, 1) = py(i)
         Next
         p_outline(x, y, False, wid)
+    End Sub
+
+    ''' <summary>
+    ''' An object type's symbol sym of diameter s, as stump_st lists it: 1 a circle entity, 2 a
+    ''' donut a quarter of s wide, 3 a broken circle (eight polyline arcs of 30 degrees), 4 a
+    ''' circle polyline; lw is the polylines' width.
+    ''' </summary>
+    Private Sub p_object(ByVal sym As Short, ByVal cx As Double, ByVal cy As Double, ByVal s As Double, ByVal lw As Double)
+        Dim i As Short
+        If sym < 1 Or sym > 4 Or s <= 0 OrElse Not p_lay(lay_cat_donut, layc_cat_donut, layct_cat_donut) Then Exit Sub
+        If sym = 1 Then p_circle(cx, cy, s / 2)
+        If sym = 2 Then p_donut(cx, cy, s / 2, s / 4)
+        For i = 0 To If(sym = 3, 7, -1)
+            p_arc(cx, cy, s / 2, i * 45, i * 45 + 30, lw)
+        Next
+        If sym = 4 And target_mode = 0 Then p_donut(cx, cy, (s + lw) / 2, (s - lw) / 2)
+        If sym = 4 And target_mode = 1 Then
+            draw_donat_circla(cx, cy, (s + lw) / 2, lw)
+            p_done()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' An arc of radius r about x, y from a1 to a2 degrees (anticlockwise from east) as a polyline
+    ''' of width wid.
+    ''' </summary>
+    Private Sub p_arc(ByVal x As Double, ByVal y As Double, ByVal r As Double, ByVal a1 As Double, ByVal a2 As Double, ByVal wid As Double)
+        Dim px() As Double = Array.ConvertAll({a1, (a1 + a2) / 2, a2}, Function(a) x + r * Math.Cos(a * one_degree))
+        Dim py() As Double = Array.ConvertAll({a1, (a1 + a2) / 2, a2}, Function(a) y + r * Math.Sin(a * one_degree))
+        If target_mode = 0 Then
+            sw_scr.Write("pline" & nl & scr_pt(px(0), py(0)) & "W" & nl & wid & nl & wid & nl & "a" & nl & "s" & nl & scr_pt(px(1), py(1)) & scr_pt(px(2), py(2)) & nl)
+        Else
+            draw_polyline(px(0), py(0), px(2), py(2), wid, wid, Math.Tan((a2 - a1) * one_degree / 4))
+            p_done()
+        End If
     End Sub
 
     ''' <summary>

@@ -1,14 +1,15 @@
 Public Class PlotTests
     ''' <summary>
     ''' A tree row: category A1, height 10, spreads N 2, S 3, E 4, W 5, RPA radius 6; flags "P"
-    ''' plot, "D" disabled; more sets other fields ("7=U 46=E": field 7 U, field 46 E).
+    ''' plot, "D" disabled, "B" plotted as a boundary; more sets other fields ("7=U 46=E": field 7
+    ''' U, field 46 E).
     ''' </summary>
     Private Function tree_row(ByVal tag As String, ByVal flags As String, ByVal x As String, ByVal y As String, Optional ByVal more As String = "") As String
         Dim h As String = " #T" & New String("#"c, line_header_len - 3)
         Dim f(line_field_len - 1) As String
         If flags.Contains("D") Then Mid(h, 20, 1) = "D"
         If flags.Contains("P") Then Mid(h, 21, 1) = "P"
-        Mid(h, 23, 1) = "T"
+        Mid(h, 23, 1) = If(flags.Contains("B"), "B", "T")
         f(0) = tag : f(1) = "Oak" : f(7) = "A1"
         f(5) = "10" : f(8) = "2" : f(9) = "3" : f(10) = "4" : f(11) = "5" : f(16) = "6"
         f(22) = x : f(23) = y
@@ -232,6 +233,22 @@ Public Class PlotTests
                 plot_can_method = 1 : plot_can_line = 0
                 f.plot_am.PerformClick()
                 Assert.Contains(" points 101.5,201.5,0,", Assert.Single(drawn(host), Function(l) l.StartsWith("spline")))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Plot_draws_object_types_with_the_symbol_text_and_boundary_of_their_type()
+        Dim f As Form1 = start_on(False, " #S" & tree_row("1", "P", "10", "20").Substring(3), " #B" & tree_row("2", "PB", "0,40,40,0", "0,0,20,20").Substring(3))
+        Run(Sub()
+                pref_sym_typa(2) = 2 : pref_text_type(2) = 3 : pref_use_gpoly(5) = True
+                f.plot_am.PerformClick()
+                Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
+                Assert.Contains(Stump_layer & nl & nl & "-color" & nl & "bylayer" & nl & "donut" & nl & "0.45" & nl & "0.9" & nl & "10,20" & nl, scr)
+                Assert.Contains("10.4,20.4" & nl & "0.5" & nl & "0" & nl & "S1" & nl, scr)
+                Assert.Contains("10.4,19.65" & nl & "0.5" & nl & "0" & nl & "Stump" & nl, scr)
+                Assert.Contains("pline" & nl & "0,0" & nl & "W" & nl & "0.4" & nl & "0.4" & nl & "40,0" & nl, scr)
+                Assert.Contains("19.5,9.75" & nl & "0.5" & nl & "0" & nl & "B2" & nl, scr)
             End Sub)
         Close(f)
     End Sub
