@@ -69,8 +69,9 @@ comm_err:
             If Mid(row, 23, 1) = "B" And total_x > 1 Then
                 plot_boundary(row)
             Else
+                ' With the category donut at the first point (pref_sym_typa 1) the others go without it.
                 For i = 0 To Math.Min(total_x, total_y) - 1
-                    plot_tree(row, xyz_array(0, i), xyz_array(1, i))
+                    plot_tree(row, xyz_array(0, i), xyz_array(1, i), i = 0 Or pref_sym_typa(0) = 0)
                 Next
             End If
             If zx = 0 And zy = 0 And total_x > 0 And total_y > 0 Then
@@ -125,10 +126,11 @@ comm_err:
     ''' Draws one row's items centred on cx, cy as the plot settings ask: for trees and groups the
     ''' shade segments, diameter circle, canopy line and hatch, NSEW axis lines, FSB bearing line,
     ''' ultimate canopy line, the RPA circles and polyline, the category symbol and its outline and
-    ''' the remove/retain symbol, each for the categories chosen for it; then their text lines. The
+    ''' the remove/retain symbol, each for the categories chosen for it (the category symbol only
+    ''' when sym); then their text lines. The
     ''' other object types get the symbol and text of their type's settings.
     ''' </summary>
-    Private Sub plot_tree(ByVal row As String, ByVal cx As Double, ByVal cy As Double)
+    Private Sub plot_tree(ByVal row As String, ByVal cx As Double, ByVal cy As Double, Optional ByVal sym As Boolean = True)
         Dim typ As Short = get_type_as_num(Mid(row, 3, 1))
         Dim catt As Short = get_catty(get_main_poz(row, 7))
         Dim cat_ok As Boolean = catt > 0 And catt < 6
@@ -195,7 +197,7 @@ comm_err:
                     p_outline(cx, cy, False, dflw_siza)
                 End If
             End If
-            p_symbol(get_sym_type(catt), typ, cx, cy, lw)
+            If sym Then p_symbol(get_sym_type(catt), typ, cx, cy, lw)
             If pref_rrr AndAlso (cat_ok Or plot_rr_method < 2) Then
                 r = pref_rsize / plot_unit / 2
                 If get_rr(catt - 1) = 1 Then
