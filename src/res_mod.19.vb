@@ -127,7 +127,7 @@ comm_err:
     ''' shade segments, diameter circle, canopy line and hatch, NSEW axis lines, FSB bearing line,
     ''' ultimate canopy line, the RPA circles and polyline, the category symbol and its outline and
     ''' the remove/retain symbol, each for the categories chosen for it (the category symbol only
-    ''' when sym); then their text lines. The
+    ''' when sym), with the canopy lines turned by the plot angle; then their text lines. The
     ''' other object types get the symbol and text of their type's settings.
     ''' </summary>
     Private Sub plot_tree(ByVal row As String, ByVal cx As Double, ByVal cy As Double, Optional ByVal sym As Boolean = True)
@@ -158,17 +158,17 @@ comm_err:
             End If
             If pref_hatch And canopy_m(sp) >= 0 AndAlso p_lay(lay_canopy_hatch, layc_canopy_hatch, layct_canopy_hatch) Then p_hatch(cx, cy, sp)
             If pref_nsew And sp(0) + sp(2) + sp(4) + sp(6) > 0 AndAlso p_lay(lay_axiss_line, layc_axiss_line, layct_axiss_line) Then
-                p_line(cx, cy, cx, cy + sp(0))
-                p_line(cx, cy, cx + sp(2), cy)
-                p_line(cx, cy, cx, cy - sp(4))
-                p_line(cx, cy, cx - sp(6), cy)
+                For i = 0 To 3
+                    get_xy(i * 90 + p_angle(), sp(i * 2), sp(i * 2), sp(i * 2), sp(i * 2), 3)
+                    p_line(cx, cy, cx + pixel_x, cy + pixel_y)
+                Next
             End If
             ' The FSB bearing line runs from the stem to the canopy line in the bearing's direction.
             i = Array.IndexOf({"N", "NE", "E", "SE", "S", "SW", "W", "NW"}, UCase(Trim(get_main_poz(row, 46)))) * 45
             If pref_fsb And i >= 0 AndAlso canopy_m(sp) >= 0 Then
                 fill_canopy(360, sp)
                 r = Math.Sqrt(preview_plot_array(i, 0) ^ 2 + preview_plot_array(i, 1) ^ 2)
-                If r > 0 AndAlso p_lay(lay_fsb_line, layc_fsb_line, layct_fsb_line) Then p_wline(cx, cy, cx + Math.Sin(i * one_degree) * r, cy + Math.Cos(i * one_degree) * r, 0)
+                If r > 0 AndAlso p_lay(lay_fsb_line, layc_fsb_line, layct_fsb_line) Then p_wline(cx, cy, cx + Math.Sin((i + p_angle()) * one_degree) * r, cy + Math.Cos((i + p_angle()) * one_degree) * r, 0)
             End If
             sp = spreads(row, 29)
             If pref_canopyu And cat_ok AndAlso cat_uc_flag(catt - 1) And canopy_m(sp) >= 0 AndAlso p_lay(lay_ucanopy_line, layc_ucanopy_line, layct_ucanopy_line) Then
@@ -405,13 +405,14 @@ comm_err:
 
     ''' <summary>
     ''' A closed outline through the points of preview_plot_array rows 0 to 359, offsets from x, y:
-    ''' a spline when spl, else a polyline of width wid.
+    ''' a spline when spl (a canopy line, whose end tangents turn with the plot angle), else a
+    ''' polyline of width wid.
     ''' </summary>
     Private Sub p_outline(ByVal x As Double, ByVal y As Double, ByVal spl As Boolean, ByVal wid As Double)
         Dim i As Short
         Dim first As Boolean = True
         If target_mode = 1 Then
-            If spl Then draw_spline_array(x, y, 0, 0, 0) Else draw_poly_array(x, y, 0, wid, 0)
+            If spl Then draw_spline_array(x, y, p_angle(), 0, 0) Else draw_poly_array(x, y, 0, wid, 0)
             p_done()
             Exit Sub
         End If
@@ -484,7 +485,7 @@ comm_err:
     Private Sub p_canopy(ByVal cx As Double, ByVal cy As Double, ByVal sp() As Double, ByVal wid As Double)
         Dim i As Short
         fill_canopy(If(plot_can_line = 0, 360 \ plot_can_points, 360S), sp)
-        If plot_can_line <> 0 Then update_array(0, 0, plot_can_line, 0)
+        If plot_can_line <> 0 Or p_angle() <> 0 Then update_array(p_angle(), 0, plot_can_line, 0)
         p_outline(cx, cy, plot_can_entity = 0, wid)
         If plot_can_line <> 2 Or plot_error_type <> 0 Then Exit Sub
         If target_mode = 1 Then
@@ -499,10 +500,18 @@ comm_err:
     End Sub
 
     ''' <summary>
+    ''' The plot angle (0 to 360 degrees clockwise) the canopy lines are turned by; 0 when not set.
+    ''' </summary>
+    Private Function p_angle() As Double
+        Return If(plot_angle_flaga, (plot_angler + 360) Mod 360, 0)
+    End Function
+
+    ''' <summary>
     ''' The canopy hatch: a closed polyline through the canopy outline of sp, hatched.
     ''' </summary>
     Private Sub p_hatch(ByVal cx As Double, ByVal cy As Double, ByVal sp() As Double)
         fill_canopy(360 \ plot_can_points, sp)
+        If p_angle() <> 0 Then update_array(p_angle(), 0, 0, 0)
         If target_mode = 1 Then
             draw_poly_hatch_array(cx, cy, 0)
             p_done()

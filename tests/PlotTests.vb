@@ -267,4 +267,17 @@ Public Class PlotTests
             End Sub)
         Close(f)
     End Sub
+
+    <Fact>
+    Public Sub Plot_turns_the_canopy_lines_by_the_plot_angle()
+        Dim f As Form1 = start_on(False, tree_row("1", "P", "100", "200"))
+        Run(Sub()
+                plot_angle_flaga = True : plot_angler = 30
+                f.plot_am.PerformClick()
+                Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
+                Assert.Contains("spline" & nl & "101,201.732" & nl, scr)
+                Assert.Contains("line" & nl & "100,200" & nl & "101,201.732" & nl, scr)
+            End Sub)
+        Close(f)
+    End Sub
 End Class
