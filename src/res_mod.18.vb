@@ -108,6 +108,8 @@ Partial Module res_mod
             End If
             Dim rw As Single = If(dnp_dflw, plop_mm(dnp_dflw_size), 1)
             If dnp_pd1a Then plop_rpa(g, r, plop_c(laycx_rpa_circle, layctx_rpa_circle), rw)
+            Dim p As Single = r * 0.2F / ratio
+            If dnp_pref_pd20 Then g.DrawEllipse(New Pen(plop_c(layc_rpa20_circle, layct_rpa20_circle)), x_spot - p, y_spot - p, p * 2, p * 2)
             If dnp_pref_pdws Then plop_rpa(g, r + dnp_tpz_ws_val / 1000, plop_c(layc_rpab2_circle, layct_rpab2_circle), rw)
             If dnp_pd2 And dnp_side > 2 Then
                 ' The RPA polyline is a polygon of dnp_side sides round base circle 1 or 2.
@@ -123,6 +125,18 @@ Partial Module res_mod
             If dnp_fdiam Then g.FillEllipse(New SolidBrush(dc), x_spot - d / 2, y_spot - d / 2, d, d)
             If dnp_diam Then g.DrawEllipse(New Pen(dc), x_spot - d / 2, y_spot - d / 2, d, d)
             If dnp_cati Then plop_symbol(g, cat, slot, 0, 0, kog)
+            ' The remove/retain symbol as the plot draws it: a cross to remove, a ring to retain.
+            If dnp_rr AndAlso (cat > 0 And cat < 6 Or plot_rr_method < 2) Then
+                p = plop_mm(dnp_rsize) / 2
+                Dim rp As New Pen(plop_c(layc_retain_symbol, layct_retain_symbol), If(dnp_sym_line_switch, plop_mm(dnp_sym_linesize), 1))
+                If get_rr(cat - 1) = 1 Then
+                    rp.Color = plop_c(layc_remove_symbol, layct_remove_symbol)
+                    g.DrawLine(rp, x_spot - p, y_spot - p, x_spot + p, y_spot + p)
+                    g.DrawLine(rp, x_spot - p, y_spot + p, x_spot + p, y_spot - p)
+                Else
+                    g.DrawEllipse(rp, x_spot - p, y_spot - p, p * 2, p * 2)
+                End If
+            End If
         Else
             plop_object(g, dnp_stype(slot), slot)
         End If

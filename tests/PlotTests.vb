@@ -280,4 +280,29 @@ Public Class PlotTests
             End Sub)
         Close(f)
     End Sub
+
+    <Fact>
+    Public Sub Plot_settings_preview_draws_the_RPA_20_percent_circle_and_the_remove_retain_symbol_when_ticked()
+        Dim f As Form1 = Start()
+        Dim c20 As Color = match_acada_colour(pd20_layer_col), crr As Color = match_acada_colour(s11_layer_col)
+        Dim count = Function(c As Color) Enumerable.Range(0, x_bit.Width * x_bit.Height).Count(Function(i) x_bit.GetPixel(i Mod x_bit.Width, i \ x_bit.Width).ToArgb() = c.ToArgb())
+        Dim n(3) As Integer
+        Run(Sub()
+                Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler tm.Tick, Sub()
+                                        Dim d As Form3 = Application.OpenForms.OfType(Of Form3)().FirstOrDefault(Function(x) x.Visible)
+                                        If d Is Nothing Then Exit Sub
+                                        tm.Stop()
+                                        n(0) = count(c20) : n(1) = count(crr)
+                                        d.tp20_cbox.Checked = True
+                                        d.rr_cbox.Checked = True
+                                        n(2) = count(c20) : n(3) = count(crr)
+                                        d.asbut.PerformClick()
+                                    End Sub
+                tm.Start()
+                f.AdjustPlotSettingsToolStripMenuItem.PerformClick()
+                Assert.True(n(2) > n(0) And n(3) > n(1), String.Join(",", n))
+            End Sub)
+        Close(f)
+    End Sub
 End Class
