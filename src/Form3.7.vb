@@ -212,7 +212,7 @@ abt_country:
             pref_mtxt_height(kkk) = ref_mtxt_height(kkk)
             pref_txt_offset(kkk) = ref_txt_offset(kkk)
             pref_sym_outersize(kkk) = ref_sym_outersiz(kkk)
-            pref_sym_outersize(kkk) = ref_sym_outersiz(kkk)
+            pref_boundry_wid(kkk) = ref_boundry_wid(kkk)
             pref_dsptextwithtaga(kkk) = ref_dsptextwithtag(kkk)
             pref_sym_typa(kkk) = ref_sym_type(kkk)
             pref_text_type(kkk) = ref_text_type(kkk)

@@ -814,7 +814,10 @@ Partial Class Form3
     Private Function don(ByVal vx As String) As String
         cas1_short = Val(vx)
         Dim x As New colourpicker
-        If x.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Dim r As DialogResult = x.ShowDialog()
+        ' The picker disposed the shared bitmap the preview shows; the next redraw makes a new one.
+        sb.Image = Nothing
+        If r = Windows.Forms.DialogResult.OK Then
             Return CInt(cas1_short)
         Else
             Return vx

@@ -218,9 +218,8 @@ comm_err:
 
     ''' <summary>
     ''' A row of boundary style with several X/Y points: one closed polyline through them (of the
-    ''' type's boundary width when its settings use it), and the text lines at the first point; an
-    ''' object type's text at the first point or (pref_btext_type 1, as sgt_pos lists it) about
-    ''' the middle of the points.
+    ''' type's boundary width when its settings use it), and the text lines (an object type's text)
+    ''' in the boundary text height at the first point or about the middle of the points.
     ''' </summary>
     Private Sub plot_boundary(ByVal row As String)
         Dim i As Short
@@ -237,13 +236,18 @@ comm_err:
             Next
             p_outline(xyz_array(0, 0), xyz_array(1, 0), False, If(pref_use_gpoly(typ), pref_boundry_wid(typ) / plot_unit, 0))
         End If
-        If pref_text And typ < 2 Then p_text_lines(row, xyz_array(0, 0), xyz_array(1, 0), typ)
-        If typ < 2 Then Exit Sub
-        If pref_btext_type(typ) = 1 Then
+        ' The text place as tgt_pos lists it (0 none, 1 first node, 2 centred); sgt_pos, for the
+        ' other types, lists it from 1.
+        Dim bt As Short = pref_btext_type(typ) + If(typ < 2, 0S, 1S)
+        If bt = 2 Then
             mx = (Enumerable.Range(0, n).Min(Function(j) xyz_array(0, j)) + Enumerable.Range(0, n).Max(Function(j) xyz_array(0, j))) / 2
             my = (Enumerable.Range(0, n).Min(Function(j) xyz_array(1, j)) + Enumerable.Range(0, n).Max(Function(j) xyz_array(1, j))) / 2
         End If
-        p_obj_text(row, typ, mx, my, pref_mtxt_height(typ) / plot_unit, pref_btext_type(typ) = 1)
+        If typ >= 2 Then
+            p_obj_text(row, typ, mx, my, pref_mtxt_height(typ) / plot_unit, bt = 2)
+        ElseIf pref_text And bt > 0 Then
+            p_text_lines(row, mx, my, typ, pref_mtxt_height(typ) / plot_unit)
+        End If
     End Sub
 
     ''' <summary>
@@ -272,11 +276,11 @@ comm_err:
 
     ''' <summary>
     ''' Text lines of the row in the order of text_plat_order (codes as tdoo lists them), from the
-    ''' offset point up and to the right of cx, cy downwards, in the sizes of style st.
+    ''' offset point up and to the right of cx, cy downwards, in the sizes of style st (or height h).
     ''' </summary>
-    Private Sub p_text_lines(ByVal row As String, ByVal cx As Double, ByVal cy As Double, ByVal st As Short)
+    Private Sub p_text_lines(ByVal row As String, ByVal cx As Double, ByVal cy As Double, ByVal st As Short, Optional ByVal h As Double = 0)
         Dim fld() As Short = {-1, 0, 1, 7, 3, 5, 2, 16, 17, 6, 19, 28, 18, 27, 45}
-        Dim h As Double = pref_stxt_height(st) / plot_unit
+        If h = 0 Then h = pref_stxt_height(st) / plot_unit
         Dim off As Double = pref_txt_offset(st) / plot_unit
         Dim i, c As Short
         Dim t As String

@@ -239,9 +239,9 @@ Public Class PlotTests
 
     <Fact>
     Public Sub Plot_draws_object_types_with_the_symbol_text_and_boundary_of_their_type()
-        Dim f As Form1 = start_on(False, " #S" & tree_row("1", "P", "10", "20").Substring(3), " #B" & tree_row("2", "PB", "0,40,40,0", "0,0,20,20").Substring(3))
+        Dim f As Form1 = start_on(False, " #S" & tree_row("1", "P", "10", "20").Substring(3), " #B" & tree_row("2", "PB", "0,40,40,0", "0,0,20,20").Substring(3), tree_row("3", "PB", "0,40,40,0", "0,0,20,20"))
         Run(Sub()
-                pref_sym_typa(2) = 2 : pref_text_type(2) = 3 : pref_use_gpoly(5) = True
+                pref_sym_typa(2) = 2 : pref_text_type(2) = 3 : pref_use_gpoly(5) = True : pref_btext_type(0) = 2
                 f.plot_am.PerformClick()
                 Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
                 Assert.Contains(Stump_layer & nl & nl & "-color" & nl & "bylayer" & nl & "donut" & nl & "0.45" & nl & "0.9" & nl & "10,20" & nl, scr)
@@ -249,6 +249,7 @@ Public Class PlotTests
                 Assert.Contains("10.4,19.65" & nl & "0.5" & nl & "0" & nl & "Stump" & nl, scr)
                 Assert.Contains("pline" & nl & "0,0" & nl & "W" & nl & "0.4" & nl & "0.4" & nl & "40,0" & nl, scr)
                 Assert.Contains("19.5,9.75" & nl & "0.5" & nl & "0" & nl & "B2" & nl, scr)
+                Assert.Contains("20.4,10.4" & nl & "0.5" & nl & "0" & nl & "3" & nl, scr)
             End Sub)
         Close(f)
     End Sub

@@ -132,6 +132,13 @@ Public Class SettingsTests
                                     End Sub)
                 f.AdjustPlotSettingsToolStripMenuItem.PerformClick()
                 Assert.Equal(34, CInt(ac_layer_col))
+                ' The preview, opened again, draws after the picker has used the shared bitmap.
+                WhenShown(Of Form3)(Sub(d)
+                                        d.tc1.SelectedIndex = 0
+                                        d.asbut.PerformClick()
+                                    End Sub)
+                f.AdjustPlotSettingsToolStripMenuItem.PerformClick()
+                Assert.False(f.IsDisposed)
             End Sub)
         Close(f)
     End Sub
