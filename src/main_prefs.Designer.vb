@@ -558,7 +558,7 @@ Partial Class main_prefs
         Me.psett_cb.Location = New System.Drawing.Point(12, 212)
         Me.psett_cb.Name = "psett_cb"
         Me.psett_cb.Size = New System.Drawing.Size(400, 20)
-        Me.psett_cb.Text = "Use the Plot Settings held in Loaded Files"
+        Me.psett_cb.Text = "Do Not Load the Plot Settings held in Files"
         '
         'usn_cb
         '
