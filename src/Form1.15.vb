@@ -208,6 +208,7 @@ Partial Friend Class Form1
             view_start = 1
             current_tree = 1
             curry_file = ""
+            clr_proj()
         End If
         changes = True
         ReDim text_sel(total_trees)

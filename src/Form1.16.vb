@@ -377,7 +377,7 @@ Partial Friend Class Form1
 
     Private Sub c_ea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c_ea.Click, eac_men.Click
         clr_highlitez(True)
-        dsp_scrn()
+        dsp_scrn_check(True)
     End Sub
 
     ''' <summary>
@@ -391,7 +391,7 @@ Partial Friend Class Form1
         Next
         set_divi()
         clr_highlitez(True)
-        dsp_scrn()
+        dsp_scrn_check(True)
     End Sub
 
     ''' <summary>

@@ -218,7 +218,8 @@ comm_err:
 
     ''' <summary>
     ''' A row of boundary style with several X/Y points: one closed polyline through them (of the
-    ''' type's boundary width when its settings use it), and the text lines (an object type's text)
+    ''' type's boundary width when its settings use it), a tree's or group's category symbol at the
+    ''' first point when pref_sym_typa asks for it, and the text lines (an object type's text)
     ''' in the boundary text height at the first point or about the middle of the points.
     ''' </summary>
     Private Sub plot_boundary(ByVal row As String)
@@ -236,6 +237,7 @@ comm_err:
             Next
             p_outline(xyz_array(0, 0), xyz_array(1, 0), False, If(pref_use_gpoly(typ), pref_boundry_wid(typ) / plot_unit, 0))
         End If
+        If typ < 2 And pref_sym_typa(typ) = 1 Then p_symbol(get_sym_type(get_catty(get_main_poz(row, 7))), typ, xyz_array(0, 0), xyz_array(1, 0), If(pref_sym_line_switch, pref_sym_linesize / plot_unit, 0))
         ' The text place as tgt_pos lists it (0 none, 1 first node, 2 centred); sgt_pos, for the
         ' other types, lists it from 1.
         Dim bt As Short = pref_btext_type(typ) + If(typ < 2, 0S, 1S)

@@ -255,13 +255,13 @@ Public Class PlotTests
     End Sub
 
     <Fact>
-    Public Sub Plot_draws_the_category_donut_of_several_points_at_the_first_alone_when_set()
-        Dim f As Form1 = start_on(False, tree_row("1", "P", "10,30,50", "20,20,20"))
+    Public Sub Plot_draws_the_category_donut_of_several_points_or_a_boundary_at_the_first_alone_when_set()
+        Dim f As Form1 = start_on(False, tree_row("1", "P", "10,30,50", "20,20,20"), tree_row("2", "PB", "60,80,80", "0,0,20"))
         Dim donuts = Function() Text.RegularExpressions.Regex.Matches(File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr")), "donut\r\n0\r\n0.9\r\n(.*)\r\n").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value).ToArray()
         Run(Sub()
                 pref_sym_typa(0) = 1 : pref_sym_typa(1) = 1
                 f.plot_am.PerformClick()
-                Assert.Equal({"10,20"}, donuts())
+                Assert.Equal({"10,20", "60,0"}, donuts())
                 pref_sym_typa(0) = 0 : pref_sym_typa(1) = 0
                 f.plot_am.PerformClick()
                 Assert.Equal({"10,20", "30,20", "50,20"}, donuts())
