@@ -226,9 +226,10 @@ comm_err:
         Dim i As Short
         Dim n As Short = Math.Min(Math.Min(total_x, total_y), 360S)
         Dim typ As Short = Math.Max(get_type_as_num(Mid(row, 3, 1)), 0S)
+        Dim catt As Short = get_catty(get_main_poz(row, 7))
         Dim mx As Double = xyz_array(0, 0)
         Dim my As Double = xyz_array(1, 0)
-        load_layer_deff(If(typ >= 2, 98 + typ, get_catty(get_main_poz(row, 7))))
+        load_layer_deff(If(typ >= 2, 98 + typ, catt))
         If pref_bl AndAlso p_lay(lay_boundary_line, layc_boundry_line, layct_boundary_line) Then
             fill_outline(0, 0, 0, 0, 0)
             For i = 0 To n - 1
@@ -237,7 +238,7 @@ comm_err:
             Next
             p_outline(xyz_array(0, 0), xyz_array(1, 0), False, If(pref_use_gpoly(typ), pref_boundry_wid(typ) / plot_unit, 0))
         End If
-        If typ < 2 And pref_sym_typa(typ) = 1 Then p_symbol(get_sym_type(get_catty(get_main_poz(row, 7))), typ, xyz_array(0, 0), xyz_array(1, 0), If(pref_sym_line_switch, pref_sym_linesize / plot_unit, 0))
+        If typ < 2 And pref_sym_typa(typ) = 1 Then p_symbol(get_sym_type(catt), typ, xyz_array(0, 0), xyz_array(1, 0), If(pref_sym_line_switch, pref_sym_linesize / plot_unit, 0))
         ' The text place as tgt_pos lists it (0 none, 1 first node, 2 centred); sgt_pos, for the
         ' other types, lists it from 1.
         Dim bt As Short = pref_btext_type(typ) + If(typ < 2, 0S, 1S)
