@@ -424,7 +424,7 @@ Partial Friend Class Form1
             current_tree = j
             ' Scrolls so the found row sits three rows below the top, with the top clamped at row
             ' 1. For example, j = 10 shows from row 7, and j = 2 shows from row 1.
-            If j - 3 < 1 Then j = 1
+            If j - 3 < 1 Then j = 4
             set_view(j - 3)
         End If
     End Sub
