@@ -26,16 +26,16 @@ Partial Friend Class Form1
             napp_path = get_napp_path(1, 1, "\Arborcad")
             If napp_path = "" Then
                 MsgBox("Can not create Settings Folder", MsgBoxStyle.Critical)
-                ' Close does not leave this method; the steps below still run with napp_path
-                ' empty.
+                ' Close does not leave this method, so Exit Sub ends startup here.
                 Me.Close()
+                Exit Sub
             End If
             oldapp_path = get_napp_path(0, 0, "\Arborcad")
             If oldapp_path <> "" Then
                 'move the three settings files over
-                FileCopy(oldapp_path & "arborcad_sprefs.txt", napp_path & "arborcad_sprefs.txt")
-                FileCopy(oldapp_path & "arborcad_filters.txt", napp_path & "arborcad_filters.txt")
-                FileCopy(oldapp_path & "arborcad_key.txt", napp_path & "arborcad_key.txt")
+                If Dir(oldapp_path & "arborcad_sprefs.txt", FileAttribute.Normal) <> "" Then FileCopy(oldapp_path & "arborcad_sprefs.txt", napp_path & "arborcad_sprefs.txt")
+                If Dir(oldapp_path & "arborcad_filters.txt", FileAttribute.Normal) <> "" Then FileCopy(oldapp_path & "arborcad_filters.txt", napp_path & "arborcad_filters.txt")
+                If Dir(oldapp_path & "arborcad_key.txt", FileAttribute.Normal) <> "" Then FileCopy(oldapp_path & "arborcad_key.txt", napp_path & "arborcad_key.txt")
 
 
                 ' Mid drops the last character, the trailing separator, so the folder path is
