@@ -73,7 +73,7 @@ abt_country:
         Dim col As Short
         ' Starting at 256 makes the range test below fail whenever the digit check did not pass.
         col = 256
-        If ccode = True Then
+        If ccode = True And Val(acap) <= 255 Then
             col = Val(acap)
         End If
         If col < 0 Or col > 255 Then ccode = False
