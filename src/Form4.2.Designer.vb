@@ -841,7 +841,7 @@ Partial Class Form4
         '
         Me.latin_fb.BackColor = System.Drawing.Color.Black
         Me.latin_fb.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.latin_fb.ForeColor = System.Drawing.Color.Black
+        Me.latin_fb.ForeColor = System.Drawing.Color.White
         Me.latin_fb.Location = New System.Drawing.Point(58, 21)
         Me.latin_fb.Name = "latin_fb"
         Me.latin_fb.Size = New System.Drawing.Size(53, 20)
