@@ -158,7 +158,7 @@ Partial Friend Class Form4
         If wow = 0 Then wx = blank_filter
         ' At most nine filters are kept. selected_f is 1-based, so after the increment it points
         ' at the filter just added.
-        If tot_ffilters >= 9 Then Exit Sub
+        If tot_ffilters >= 9 Then feedback = True : Exit Sub
         ffilters(tot_ffilters) = wx
         tot_ffilters = tot_ffilters + 1
         selected_f = tot_ffilters
