@@ -69,8 +69,8 @@ Partial Class Form4
         hgt2_fb.BackColor = Color.FromName(f_cols(7, 0)) : hgt2_fb.ForeColor = Color.FromName(f_cols(7, 1))
         c_fb.BackColor = Color.FromName(f_cols(8, 0)) : c_fb.ForeColor = Color.FromName(f_cols(8, 1))
         n_fb.BackColor = Color.FromName(f_cols(9, 0)) : n_fb.ForeColor = Color.FromName(f_cols(9, 1))
-        s_fb.BackColor = Color.FromName(f_cols(11, 0)) : s_fb.ForeColor = Color.FromName(f_cols(11, 1))
-        e_fb.BackColor = Color.FromName(f_cols(10, 0)) : e_fb.ForeColor = Color.FromName(f_cols(10, 1))
+        s_fb.BackColor = Color.FromName(f_cols(10, 0)) : s_fb.ForeColor = Color.FromName(f_cols(10, 1))
+        e_fb.BackColor = Color.FromName(f_cols(11, 0)) : e_fb.ForeColor = Color.FromName(f_cols(11, 1))
         w_fb.BackColor = Color.FromName(f_cols(12, 0)) : w_fb.ForeColor = Color.FromName(f_cols(12, 1))
         ne_fb.BackColor = Color.FromName(f_cols(13, 0)) : ne_fb.ForeColor = Color.FromName(f_cols(13, 1))
         nw_fb.BackColor = Color.FromName(f_cols(14, 0)) : nw_fb.ForeColor = Color.FromName(f_cols(14, 1))
@@ -114,7 +114,7 @@ Partial Class Form4
 
         ' selected_f and cur_mfilter are 1-based, and 0 means no filter, so the array index is
         ' selected_f - 1. hold_filter keeps the last saved text of the filter being edited.
-        If tot_ffilters <> 0 Then
+        If tot_ffilters <> 0 And cur_mfilter <> 0 Then
             selected_f = cur_mfilter
             edit_mode = True
             edit_filter = ffilters(selected_f - 1)
