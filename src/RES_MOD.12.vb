@@ -379,6 +379,7 @@ ender:
             Loop Until dec > 359
         End If
  
+        dwg.Dispose()
     End Sub
 
     Friend Function latin_format(ByVal rik As String) As String
@@ -514,6 +515,7 @@ ender:
             End If
             dec = dec + 3
         Loop Until dec > 35
+        dwg.Dispose()
 
     End Sub
 
