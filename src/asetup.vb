@@ -162,6 +162,9 @@ Public Class asetup
 
         stop_disp = False
         load_apref()
+        ssbut.Enabled = True
+        drve_lb.Enabled = True
+        acad_clb.Enabled = True
 
     End Sub
 
