@@ -18,6 +18,7 @@ Friend Sub find_acads()
         Dim pook As Short
         pook = 0
         Dim vyt As Short
+        acad_total = 0
         For vyt = 0 To azet.drve_lb.Items.Count - 1
             q = 1
             If azet.drve_lb.GetItemChecked(vyt) Then
@@ -34,8 +35,7 @@ Friend Sub find_acads()
                 q = 5
                 sw.Close()
                 q = 6
-                ' The count and the stop flag are reset at the start of each checked drive.
-                acad_total = 0
+                ' The stop flag is reset at the start of each checked drive.
                 stopit = 0
                 Dim sooz As String
                 ' Any non-empty value works here; it only lets the loop run its first pass.
@@ -233,6 +233,8 @@ Friend Sub find_acads()
 finali:
         ' Shows the step and the drive count as "q.pook". For example, "7.2" means the failure
         ' happened at step 7 while scanning the second checked drive.
+        If sr IsNot Nothing Then sr.Close()
+        If sw IsNot Nothing Then sw.Close()
         MsgBox("Error Code: " & CStr(q) & "." & pook, MsgBoxStyle.Critical, "Error")
         MsgBox("Scan aborted due to file error; possibly related to scanning an empty CD, DVD or other drive." & nl & nl & "Check that all 'checked' drives are in use.", MsgBoxStyle.Critical, "Error in AutoCAD Scan")
         Exit Sub
