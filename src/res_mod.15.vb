@@ -37,6 +37,7 @@ Partial Module res_mod
 		Dim gyt As Integer
 		Dim line_num As Integer = 0
 		Dim looper3 As Integer
+        Try
         For looper3 = 1 To true_plot_total
 ' Jumping back here reads the next file line without advancing looper3, which skips lines until
 ' the wanted line number is reached.
@@ -53,7 +54,7 @@ LOOPER3_NEXT:            laym = sr.ReadLine
             dec = get_catty(mele_txt)
             If dec = 0 Or dec > 5 Then check_it = False
             ' Categories 1 to 5 map to cat_merge slots 0 to 4.
-            If cat_merge(dec - 1) = False Then check_it = False
+            If dec >= 1 AndAlso dec <= 5 AndAlso cat_merge(dec - 1) = False Then check_it = False
             unloadx(acta_xy(0, looper3))
             unloady(acta_xy(1, looper3))
             If unload_total_x = 0 Then check_it = False
@@ -86,7 +87,9 @@ LOOPER3_NEXT:            laym = sr.ReadLine
                 Next spot
             End If
         Next looper3 'outer loop3 next
+        Finally
         sr.Close()
+        End Try
 		ax_btn = 0
 		i = 0
 		gyt = 0
@@ -189,6 +192,7 @@ next_search:
 		Dim gyt As Integer
 		Dim line_num As Integer = 0
 		Dim looper3 As Integer
+        Try
         For looper3 = 1 To true_plot_total
 LOOPER3_NEXT:            laym = sr.ReadLine
             line_num = line_num + 1
@@ -200,7 +204,7 @@ LOOPER3_NEXT:            laym = sr.ReadLine
                 If dec = 0 Or dec > 5 Then check_it = False
                 ' When cat_mergar is off, only the category equal to cat_mergar_count can pass.
                 If cat_mergar = True Then
-                    If cat_merge(dec - 1) = False Then check_it = False
+                    If dec >= 1 AndAlso dec <= 5 AndAlso cat_merge(dec - 1) = False Then check_it = False
                 Else
                     If dec = cat_mergar_count Then
                         If cat_merge(dec - 1) = False Then check_it = False
@@ -251,7 +255,9 @@ LOOPER3_NEXT:            laym = sr.ReadLine
                 End If
             End If
         Next looper3 'outer loop3 next
+        Finally
         sr.Close()
+        End Try
 		Dim looper4 As Integer
         ax_btn = 0
 		i = 0

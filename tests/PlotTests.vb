@@ -270,6 +270,21 @@ Public Class PlotTests
     End Sub
 
     <Fact>
+    Public Sub Plot_merges_the_RPAs_of_the_rows_with_a_category_and_passes_over_a_row_without_one()
+        Dim f As Form1 = start_on(False, tree_row("1", "P", "100", "200"), tree_row("2", "P", "104", "200"), tree_row("3", "P", "300", "200", "7=Z9"))
+        Run(Sub()
+                pref_pd2 = True : plot_tpz2_typa = 2 : cat_mergar = True
+                f.plot_am.PerformClick()
+                Dim scr As String = File.ReadAllText(settings("arborcad_ae_scripts/arborcad_102_tree_ae.scr"))
+                ' One outline round rows 1 and 2 (x 94 to 110); row 3 has no category and is left out.
+                Dim merged As String = scr.Substring(scr.LastIndexOf("Tsurvey_RPA_TCP"))
+                Dim xs = Text.RegularExpressions.Regex.Matches(merged, "\n([0-9.]+),").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) Val(m.Groups(1).Value)).ToArray()
+                Assert.True(xs.Length > 10 AndAlso xs.All(Function(x) x > 93 And x < 111), String.Join(" ", xs))
+            End Sub)
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub Plot_turns_the_canopy_lines_by_the_plot_angle()
         Dim f As Form1 = start_on(False, tree_row("1", "P", "100", "200"))
         Run(Sub()
