@@ -242,7 +242,7 @@ Partial Module res_mod
                             Dim htoe As String = get_single_tree(k1)
                             Dim htoe2 As String = get_single_tree(j1)
                             ' Offsets are first tree minus second tree.
-                            Form1.send_a_tmess(j1, htoe, "  [" & Mid$(htoe2, 3, 1) & " " & get_main_poz(htoe2, 0) & "]  Offsets X: " & rountar_array(0, k1) - rountar_array(0, j1) & "   Y: " & rountar_array(1, k1) - rountar_array(1, j1), 1)
+                            Form1.send_a_tmess(k1, htoe, "  [" & Mid$(htoe2, 3, 1) & " " & get_main_poz(htoe2, 0) & "]  Offsets X: " & rountar_array(0, k1) - rountar_array(0, j1) & "   Y: " & rountar_array(1, k1) - rountar_array(1, j1), 1)
                             scan_dup_array += 1
                             If fos = 1 Then
                                 toggle_mark_x(k1, True)
@@ -365,7 +365,7 @@ Partial Module res_mod
         If pref_canopyu Then tp = tp & gurka("Ultimate Canopy. ", "Ultimate Canopy(NSEW or N)")
         If pref_hatch Then tp = tp & gurka("Existing Canopy Hatch. ", "Existing Canopy(NSEW or N)")
         If pref_ring Then tp = tp & gurka("Category Circle (no error checking required). ", "")
-        If pref_cati Then tp = tp & gurka("Category coloured Disc. ", "Category rating.")
+        If pref_cati Then tp = tp & gurka("Category coloured Disc. ", "Category rating")
         If pref_diam Then tp = tp & gurka("Diameter Circle. ", "Stem Diameter value")
         If pref_fdiam Then tp = tp & gurka("Diameter Circle (filled). ", "Stem Diameter value")
         If pref_rrr Then tp = tp & gurka("Remove/Retain Symbol. ", "")
