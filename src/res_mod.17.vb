@@ -454,7 +454,7 @@ Partial Module res_mod
         dia_prfg = True
         mele_txt = get_main_poz(hold_file(cub), 45)
         line_string_temp = mele_txt & Chr(126)
-        tshort = get_colly(6)
+        tshort = get_colly(45)
         If tshort <> -1 Then
             If sel_column((ds_columnz_prefs(tshort) - 1)) And 2 Then
                 dia_prfg = False
@@ -1446,7 +1446,7 @@ Partial Module res_mod
         End If
         ' field 16 is only written when the row needs canopy fields; otherwise it stays "~", and
         ' so do the derived fields 17 and 18
-        If canyes_fields_none = False Then line(16) = line_string_temp
+        If canyes_fields_none = False And shadehadt_yes_no = False Then line(16) = line_string_temp
         mele_txt = get_main_poz(hold_file(cub), 37) '------------80 col
         line_string_temp = mele_txt & Chr(126)
 
