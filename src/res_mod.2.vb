@@ -160,6 +160,7 @@ Partial Module res_mod
         ' The text box content is returned however the dialog was closed.
         edifer.ShowDialog()
         edit_box = edifer.ib_tb.Text
+        edifer.Dispose()
     End Function
 
     Friend Function chk_style_name(ByVal gip As String) As Boolean
