@@ -377,7 +377,6 @@ Partial Module res_mod
 			cx = cx + 1
 			If Len(slices(cx)) > 1 And Not Mid(slices(cx), 2, 1) = " " Then
 				abba2 = Mid(slices(cx), 1, 2)
-				cx = cx + 1
 			End If
 		End If
 		
@@ -387,7 +386,7 @@ Partial Module res_mod
 		Else
 			cx = cx + 1
 			If Len(slices(cx)) > 1 And Not Mid(slices(cx), 2, 1) = " " Then
-				abba3 = Mid(slices(1), 1, 2)
+				abba3 = Mid(slices(cx), 1, 2)
 			End If
 		End If
 		
@@ -652,7 +651,7 @@ Partial Module res_mod
 		
 		' The font is created before the sab = 0 exit. The Font constructor rejects a size of zero
 		' or less, so tsizem must be positive before any call.
-		Dim aw As New System.Drawing.Font("Microsoft Sans Serif", tsizem, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
+		Using aw As New System.Drawing.Font("Microsoft Sans Serif", tsizem, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
 		
 		ped = ""
 		
@@ -816,6 +815,7 @@ Partial Module res_mod
 			End If
 			y1 = y1 + tsizem
 		End If
+		End Using
 	End Sub
 	 
 	''' <summary>

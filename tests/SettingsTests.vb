@@ -165,11 +165,19 @@ Public Class SettingsTests
                                              d.nm_latin.Text = "Testus exemplaris"
                                              d.nm_common.Text = "Test Tree"
                                              d.nm_add.PerformClick()
+                                             d.nm_latin.Text = "Testus exemplaris y varius"
+                                             d.nm_add.PerformClick()
+                                             d.nm_latin.Text = "x Testus y exemplaris"
+                                             d.nm_add.PerformClick()
                                              d.can_but.PerformClick()
                                          End Sub)
                 f.AdjustProgramSettingsToolStripMenuItem.PerformClick()
                 Assert.Contains("Testus exemplaris (Test Tree)", f.nam_lb.Items.Cast(Of String)())
                 Assert.Contains("Testus exemplaris (Test Tree) [TeEx]", SettingsFile("arborcad_names.txt"))
+                ' A code in use takes a third piece from the word where it is found; a one-letter
+                ' first word moves the search along.
+                Assert.Contains("Testus exemplaris y varius () [TeExva]", SettingsFile("arborcad_names.txt"))
+                Assert.Contains("X Testus y exemplaris () [TeEx]", SettingsFile("arborcad_names.txt"))
                 nornelio.My.MyProject.Forms.main_prefs.load_names(2)
                 Assert.Contains("Testus exemplaris (Test Tree) [TeEx]", aframe.cname_cb.Items.Cast(Of String)())
             End Sub)
