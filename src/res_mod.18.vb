@@ -109,7 +109,7 @@ Partial Module res_mod
             Dim rw As Single = If(dnp_dflw, plop_mm(dnp_dflw_size), 1)
             If dnp_pd1a Then plop_rpa(g, r, plop_c(laycx_rpa_circle, layctx_rpa_circle), rw)
             Dim p As Single = r * 0.2F / ratio
-            If dnp_pref_pd20 Then g.DrawEllipse(New Pen(plop_c(layc_rpa20_circle, layct_rpa20_circle)), x_spot - p, y_spot - p, p * 2, p * 2)
+            If dnp_pref_pd20 Then g.DrawEllipse(plop_pen(plop_c(layc_rpa20_circle, layct_rpa20_circle)), x_spot - p, y_spot - p, p * 2, p * 2)
             If dnp_pref_pdws Then plop_rpa(g, r + dnp_tpz_ws_val / 1000, plop_c(layc_rpab2_circle, layct_rpab2_circle), rw)
             If dnp_pd2 And dnp_side > 2 Then
                 ' The RPA polyline is a polygon of dnp_side sides round base circle 1 or 2.
@@ -118,17 +118,17 @@ Partial Module res_mod
                 For q = 0 To dnp_side - 1
                     pts(q) = New PointF(x_spot + get_ofst_x(q * 360 / dnp_side + akle, r) / ratio, y_spot - get_ofst_y(q * 360 / dnp_side + akle, r) / ratio)
                 Next
-                g.DrawPolygon(New Pen(plop_c(layc_rpa22_line, layct_rpa22_line), rw), pts)
+                g.DrawPolygon(plop_pen(plop_c(layc_rpa22_line, layct_rpa22_line), rw), pts)
             End If
             Dim d As Single = Val(get_main_poz(row, 3)) / 1000 / ratio
             Dim dc As Color = plop_c(layc_dia_circle, layct_dia_circle)
-            If dnp_fdiam Then g.FillEllipse(New SolidBrush(dc), x_spot - d / 2, y_spot - d / 2, d, d)
-            If dnp_diam Then g.DrawEllipse(New Pen(dc), x_spot - d / 2, y_spot - d / 2, d, d)
+            If dnp_fdiam Then gp_brush.Color = dc : g.FillEllipse(gp_brush, x_spot - d / 2, y_spot - d / 2, d, d)
+            If dnp_diam Then g.DrawEllipse(plop_pen(dc), x_spot - d / 2, y_spot - d / 2, d, d)
             If dnp_cati Then plop_symbol(g, cat, slot, 0, 0, kog)
             ' The remove/retain symbol as the plot draws it: a cross to remove, a ring to retain.
             If dnp_rr AndAlso (cat > 0 And cat < 6 Or plot_rr_method < 2) Then
                 p = plop_mm(dnp_rsize) / 2
-                Dim rp As New Pen(plop_c(layc_retain_symbol, layct_retain_symbol), If(dnp_sym_line_switch, plop_mm(dnp_sym_linesize), 1))
+                Dim rp As Pen = plop_pen(plop_c(layc_retain_symbol, layct_retain_symbol), If(dnp_sym_line_switch, plop_mm(dnp_sym_linesize), 1))
                 If get_rr(cat - 1) = 1 Then
                     rp.Color = plop_c(layc_remove_symbol, layct_remove_symbol)
                     g.DrawLine(rp, x_spot - p, y_spot - p, x_spot + p, y_spot + p)
@@ -155,7 +155,9 @@ Partial Module res_mod
             txt_array(n) = plop_field(row, sab, slot)
             If n = 0 And dnp_text_cfla = 1 Then
                 ' The first line sits centred on the tree centre, the rest below the offset.
-                x1_d = x_spot - g.MeasureString(txt_array(0), New Font("Microsoft Sans Serif", tsizem, FontStyle.Regular, GraphicsUnit.Pixel)).Width / 2
+                Using fnt As New Font("Microsoft Sans Serif", tsizem, FontStyle.Regular, GraphicsUnit.Pixel)
+                    x1_d = x_spot - g.MeasureString(txt_array(0), fnt).Width / 2
+                End Using
                 y1 = y_spot - tsizem / 2
                 plop_text(kog, 0)
                 x1_d = x_spot + plop_mm(dnp_osize(slot))
@@ -242,12 +244,13 @@ Partial Module res_mod
     Private Sub plop_shade(ByVal g As Graphics, ByVal hgt As Single, ByVal c As Color, ByVal wid As Single)
         If hgt <= 0 Then Exit Sub
         Dim s As Single = hgt / ratio
-        g.FillPie(New SolidBrush(Color.FromArgb(50, c)), x_spot - s, y_spot - s, s * 2, s * 2, 225, 135)
-        g.DrawPie(New Pen(c, wid), x_spot - s, y_spot - s, s * 2, s * 2, 225, 135)
+        gp_brush.Color = Color.FromArgb(50, c)
+        g.FillPie(gp_brush, x_spot - s, y_spot - s, s * 2, s * 2, 225, 135)
+        g.DrawPie(plop_pen(c, wid), x_spot - s, y_spot - s, s * 2, s * 2, 225, 135)
     End Sub
 
     Private Sub plop_line(ByVal g As Graphics, ByVal c As Color, ByVal brg As Double, ByVal dist As Single)
-        g.DrawLine(New Pen(c), x_spot, y_spot, CSng(x_spot + get_ofst_x(brg, dist) / ratio), CSng(y_spot - get_ofst_y(brg, dist) / ratio))
+        g.DrawLine(plop_pen(c), x_spot, y_spot, CSng(x_spot + get_ofst_x(brg, dist) / ratio), CSng(y_spot - get_ofst_y(brg, dist) / ratio))
     End Sub
 
     ''' <summary>
@@ -258,9 +261,9 @@ Partial Module res_mod
         Dim s As Single = rr / ratio
         If dnp_rpa_type = 1 Then s = s * Math.Sqrt(Math.PI) / 2
         If dnp_rpa_type = 1 Then
-            g.DrawRectangle(New Pen(c, wid), x_spot - s, y_spot - s, s * 2, s * 2)
+            g.DrawRectangle(plop_pen(c, wid), x_spot - s, y_spot - s, s * 2, s * 2)
         Else
-            g.DrawEllipse(New Pen(c, wid), x_spot - s, y_spot - s, s * 2, s * 2)
+            g.DrawEllipse(plop_pen(c, wid), x_spot - s, y_spot - s, s * 2, s * 2)
         End If
     End Sub
 
@@ -271,6 +274,16 @@ Partial Module res_mod
     Private Function plop_c(ByVal layc As Short, ByVal layct As Short) As Color
         hooray_bit("", layc, layct)
         Return gp_pen.Color
+    End Function
+
+    ''' <summary>
+    ''' The one pen the preview draws with, set to colour c and width w, so no redraw leaves pens
+    ''' behind.
+    ''' </summary>
+    Private ReadOnly plop_p As New Pen(Color.Black)
+    Private Function plop_pen(ByVal c As Color, Optional ByVal w As Single = 1) As Pen
+        plop_p.Color = c : plop_p.Width = w : plop_p.DashStyle = Drawing2D.DashStyle.Solid
+        Return plop_p
     End Function
 
     ''' <summary>
@@ -310,9 +323,9 @@ Partial Module res_mod
         If shape = 1 Or shape = 2 Then
             plot_triangle(s, s, fill, kog)
         ElseIf shape = 0 Then
-            If fill Then g.FillEllipse(gp_brush, x_spot - p / 2, y_spot - p / 2, p, p) Else g.DrawEllipse(New Pen(c, lw), x_spot - p / 2, y_spot - p / 2, p, p)
+            If fill Then g.FillEllipse(gp_brush, x_spot - p / 2, y_spot - p / 2, p, p) Else g.DrawEllipse(plop_pen(c, lw), x_spot - p / 2, y_spot - p / 2, p, p)
         Else
-            If fill Then g.FillRectangle(gp_brush, x_spot - p / 2, y_spot - ht / 2, p, ht) Else g.DrawRectangle(New Pen(c, lw), x_spot - p / 2, y_spot - ht / 2, p, ht)
+            If fill Then g.FillRectangle(gp_brush, x_spot - p / 2, y_spot - ht / 2, p, ht) Else g.DrawRectangle(plop_pen(c, lw), x_spot - p / 2, y_spot - ht / 2, p, ht)
         End If
     End Sub
 
@@ -322,7 +335,7 @@ Partial Module res_mod
     Private Sub plop_object(ByVal g As Graphics, ByVal sym As Byte, ByVal slot As Short)
         If sym = 0 Then Exit Sub
         Dim p As Single = plop_mm(dnp_csiza(slot))
-        Dim pen As New Pen(plop_c(layc_cat_donut, layct_cat_donut), If(sym = 2, Math.Max(p / 4, 1), 1))
+        Dim pen As Pen = plop_pen(plop_c(layc_cat_donut, layct_cat_donut), If(sym = 2, Math.Max(p / 4, 1), 1))
         If sym = 3 Then pen.DashStyle = Drawing2D.DashStyle.Dash
         g.DrawEllipse(pen, x_spot - p / 2, y_spot - p / 2, p, p)
     End Sub
