@@ -815,6 +815,7 @@ Partial Class Form3
         cas1_short = Val(vx)
         Dim x As New colourpicker
         Dim r As DialogResult = x.ShowDialog()
+        x.Dispose()
         ' The picker disposed the shared bitmap the preview shows; the next redraw makes a new one.
         sb.Image = Nothing
         If r = Windows.Forms.DialogResult.OK Then
