@@ -464,9 +464,9 @@ Partial Class Form1
         Me.ccosc = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.file_dmenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.HgjhgJhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
-        Me.JhgjhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.r_fmenu = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator27 = New System.Windows.Forms.ToolStripSeparator
         Me.saf_menu = New System.Windows.Forms.ToolStripMenuItem

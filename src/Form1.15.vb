@@ -5,7 +5,7 @@ Partial Friend Class Form1
     '                  File menu
     ' ****************************************************************************************
 
-    Private Sub HgjhgJhToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HgjhgJhToolStripMenuItem.Click
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
         ret_edit()
         If changes Then
             If do_changes_diaga("file_changes", 0) = False Then Exit Sub
@@ -15,7 +15,7 @@ Partial Friend Class Form1
         dsp_scrn()
     End Sub
 
-    Private Sub JhgjhToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JhgjhToolStripMenuItem.Click
+    Private Sub OpenFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileToolStripMenuItem.Click
         loagup(0, "")
     End Sub
 

@@ -31,8 +31,8 @@ Partial Class Form1
     Friend WithEvents csr_cm As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents file_dmenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HgjhgJhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents JhgjhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents row_dmenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ec_menu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents err_dmenu As System.Windows.Forms.ToolStripMenuItem

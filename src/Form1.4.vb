@@ -996,30 +996,30 @@ Partial Friend Class Form1
         'file_dmenu
         '
         Me.file_dmenu.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.file_dmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HgjhgJhToolStripMenuItem, Me.ToolStripSeparator1, Me.JhgjhToolStripMenuItem, Me.r_fmenu, Me.ToolStripSeparator27, Me.saf_menu, Me.ToolStripSeparator2, Me.ImportAndConvertSurveyFileToolStripMenuItem, Me.ImportAndConvertSurveyFromClipboardToolStripMenuItem, Me.ToolStripSeparator3, Me.ToolStripMenuItem1, Me.ToolStripSeparator23, Me.OpenDemoFileToolStripMenuItem, Me.ToolStripSeparator26, Me.ToolStripMenuItem3, Me.ToolStripSeparator4, Me.PasteKeyToolStripMenuItem, Me.ToolStripSeparator5, Me.QuitToolStripMenuItem, Me.mi_sep, Me.mi_slot1, Me.mi_slot2, Me.mi_slot3, Me.mi_slot4, Me.mi_slot5, Me.mi_slot6, Me.mi_slot7})
+        Me.file_dmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.ToolStripSeparator1, Me.OpenFileToolStripMenuItem, Me.r_fmenu, Me.ToolStripSeparator27, Me.saf_menu, Me.ToolStripSeparator2, Me.ImportAndConvertSurveyFileToolStripMenuItem, Me.ImportAndConvertSurveyFromClipboardToolStripMenuItem, Me.ToolStripSeparator3, Me.ToolStripMenuItem1, Me.ToolStripSeparator23, Me.OpenDemoFileToolStripMenuItem, Me.ToolStripSeparator26, Me.ToolStripMenuItem3, Me.ToolStripSeparator4, Me.PasteKeyToolStripMenuItem, Me.ToolStripSeparator5, Me.QuitToolStripMenuItem, Me.mi_sep, Me.mi_slot1, Me.mi_slot2, Me.mi_slot3, Me.mi_slot4, Me.mi_slot5, Me.mi_slot6, Me.mi_slot7})
         Me.file_dmenu.Name = "file_dmenu"
         Me.file_dmenu.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.file_dmenu.Size = New System.Drawing.Size(37, 19)
         Me.file_dmenu.Text = "File"
         '
-        'HgjhgJhToolStripMenuItem
+        'NewToolStripMenuItem
         '
-        Me.HgjhgJhToolStripMenuItem.Name = "HgjhgJhToolStripMenuItem"
-        Me.HgjhgJhToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.HgjhgJhToolStripMenuItem.Size = New System.Drawing.Size(300, 22)
-        Me.HgjhgJhToolStripMenuItem.Text = "New"
+        Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
+        Me.NewToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.NewToolStripMenuItem.Size = New System.Drawing.Size(300, 22)
+        Me.NewToolStripMenuItem.Text = "New"
         '
         'ToolStripSeparator1
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(297, 6)
         '
-        'JhgjhToolStripMenuItem
+        'OpenFileToolStripMenuItem
         '
-        Me.JhgjhToolStripMenuItem.Name = "JhgjhToolStripMenuItem"
-        Me.JhgjhToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.JhgjhToolStripMenuItem.Size = New System.Drawing.Size(300, 22)
-        Me.JhgjhToolStripMenuItem.Text = "Open File ..."
+        Me.OpenFileToolStripMenuItem.Name = "OpenFileToolStripMenuItem"
+        Me.OpenFileToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.OpenFileToolStripMenuItem.Size = New System.Drawing.Size(300, 22)
+        Me.OpenFileToolStripMenuItem.Text = "Open File ..."
         '
         'r_fmenu
         '

@@ -198,7 +198,7 @@ Public Class ExportTests
                 proj_site = "Park"
                 main_cont = 1
                 Invoke(f, "act_surv")
-                f.HgjhgJhToolStripMenuItem.PerformClick()
+                f.NewToolStripMenuItem.PerformClick()
                 Assert.Equal("", proj_site)
                 Assert.Equal("", f.pj_site.Text)
                 proj_job = "J1"
