@@ -276,11 +276,12 @@ Partial Module res_mod
         Return gp_pen.Color
     End Function
 
-    ''' <summary>
-    ''' The one pen the preview draws with, set to colour c and width w, so no redraw leaves pens
-    ''' behind.
-    ''' </summary>
     Private ReadOnly plop_p As New Pen(Color.Black)
+
+    ''' <summary>
+    ''' plop_p, the one pen the preview draws with, set to colour c and width w, so no redraw
+    ''' leaves pens behind.
+    ''' </summary>
     Private Function plop_pen(ByVal c As Color, Optional ByVal w As Single = 1) As Pen
         plop_p.Color = c : plop_p.Width = w : plop_p.DashStyle = Drawing2D.DashStyle.Solid
         Return plop_p
