@@ -506,7 +506,7 @@ L0:
                 ' and anything else matches itself. For "A(12)B", a match on the group sets c to
                 ' the ")" at 5, and the later c += 1 moves it to 6 for "B".
                 If routines.tp = "(" Then
-                    For h = 2 To Len(l)
+                    For h = c + 1 To Len(l)
                         routines.tp = Mid(l, h, 1)
                         If routines.tp = ")" Then
                             Exit For
@@ -628,8 +628,8 @@ L0:
         Return k
 ' Any I/O error in either pass lands here, and the count found so far is returned.
 L0:
-        m.Close()
-        q.Close()
+        If m IsNot Nothing Then m.Close()
+        If q IsNot Nothing Then q.Close()
         MsgBox("Error in strip routine", MsgBoxStyle.OkOnly)
         Return k
     End Function

@@ -118,10 +118,11 @@ Public Class FileMenuTests
     Public Sub Import_turns_each_record_into_a_row_through_the_filter()
         Dim f As Form1 = Start()
         Run(Sub()
-                mfilters(0) = filt
+                ' The region from a start marker with two groups to ">" is stripped, its comma with it.
+                mfilters(0) = filt.Replace("[N][][][N]", "[N][<(ab)(cd)][>][N]")
                 tot_mfilters = 1
                 cur_mfilter = 1
-                File.WriteAllText(napp_path.Replace("\", "/") & "arborcad_source_temp.tmp", "T1,""Oak"",x,0.45,Group" & vbCrLf & "S2,Ash,x,0.3," & vbCrLf)
+                File.WriteAllText(napp_path.Replace("\", "/") & "arborcad_source_temp.tmp", "T1,""Oak"",x<ac note, more>,0.45,Group" & vbCrLf & "S2,Ash,x,0.3," & vbCrLf)
                 Invoke(f, "import_survey")
                 Assert.Equal(2, CInt(total_trees))
                 Dim r() As String = Rows()
@@ -131,6 +132,10 @@ Public Class FileMenuTests
                 Assert.Equal("S", Mid(r(1), 3, 1))
                 Assert.Equal("1", get_main_poz(r(1), 4))
                 Assert.True(changes)
+                ' A source that can't be read is reported, not thrown.
+                File.Delete(napp_path.Replace("\", "/") & "arborcad_holdsource_temp.tmp")
+                stripper(napp_path & "missing.tmp", mfilters(0))
+                Assert.Equal("Error in strip routine", Shown.Last())
             End Sub)
         Answers.Enqueue(DialogResult.Yes)
         Close(f)
